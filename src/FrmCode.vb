@@ -36,6 +36,7 @@ Public Class FrmCode
         m_sPcode = sPcode
         m_iGubun = iGubun
         m_sSearchTxt = sData1
+        Call DGClearAll()
         Call GradeReset(DGMain, DTS, DT)
         Call Select_Grid()
 
@@ -269,7 +270,7 @@ Public Class FrmCode
     End Sub
 
 
-    Private Sub BtnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelect.Click
+    Private Sub BtnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelect.Click, MenuItem1.Click
         m_sCodeName = DGMain.Item(DGMain.CurrentCell.RowNumber, 1).ToString
         m_sCodeCode = DGMain.Item(DGMain.CurrentCell.RowNumber, 0).ToString
         If m_iGubun = 2 Then

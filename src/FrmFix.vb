@@ -501,10 +501,10 @@ Public Class FrmFix
                 End If
             Next
             Ret = GetSQLResult(SqlStr)
-            ' Only a reply that trims to "e" counts as failure. Any other reply, empty included,
-            ' is reported as sent and clears the rows. DTS.Clear empties the rows but keeps the
+            ' A reply that starts with "e" is a failure and keeps the rows. Any other reply is
+            ' reported as sent and clears the rows. DTS.Clear empties the rows but keeps the
             ' columns and the grid binding.
-            If Trim(Ret) = "e" Then
+            If Strings.Left(Ret, 1) = "e" Then
                 MyMsgBox("전송에 실패하였습니다.")
             Else
                 MyMsgBox("전송 완료 되었습니다")
@@ -656,6 +656,7 @@ Public Class FrmFix
 
             Dim sSQL As String = ""
             sSQL = ""
+            sSQL &= g_sLogginDBName & Chr(9) & g_sLogginUCode & Chr(9) & "002" & Chr(9) & "7" & Chr(13)
             sSQL &= "SELECT "
             sSQL &= " compname "
             sSQL &= ",ceoname "
@@ -698,6 +699,7 @@ Public Class FrmFix
             '받는자(고객사) 조회
 
             sSQL = ""
+            sSQL &= g_sLogginDBName & Chr(9) & g_sLogginUCode & Chr(9) & "002" & Chr(9) & "5" & Chr(13)
             sSQL &= "SELECT "
             sSQL &= " compname "
             sSQL &= ",ceoname "
@@ -761,8 +763,8 @@ Public Class FrmFix
             '*************************************************
             PrtRes = SaveSpool(Chr(10), 0, False)
             PrtRes = SaveSpool("영 수 증" & Chr(10), 3, True)
-            ' "hh" is a 12-hour clock with no AM/PM, so 13:05 prints as 01:05.
-            PrtRes = SaveSpool("발행시간: " & Format(Now(), "yyyy-MM-dd  hh:mm:ss") & Chr(10), 0, False)
+            ' "HH" is the 24-hour clock, so 13:05 prints as 13:05.
+            PrtRes = SaveSpool("발행시간: " & Format(Now(), "yyyy-MM-dd  HH:mm:ss") & Chr(10), 0, False)
             ' Rule lines are 32 characters long. Keep new ones the same length so they line up.
             PrtRes = SaveSpool("================================" & Chr(10), 0, True)
             PrtRes = SaveSpool("         공    급    자         " & Chr(10), 0, True)

@@ -312,9 +312,9 @@ Public Class FrmManage
         Dim Saturday As Date
         Dim currentDate As DateTime = Date.Now
 
-        ' This goes back DayOfWeek minus one days. On a Wednesday (3) it steps back 2 days to
-        ' Monday, and on a Sunday (0) it steps forward 1 day. The range always ends today.
-        Sunday = currentDate.AddDays(-(Today.DayOfWeek) + 1)
+        ' The week starts on Monday: on a Wednesday (3) this steps back 2 days, and on a Sunday (0)
+        ' back 6. The range always ends today.
+        Sunday = currentDate.AddDays(-((Today.DayOfWeek + 6) Mod 7))
 
         Saturday = Today
 

@@ -208,9 +208,9 @@ Public Class FrmOrder
         Dim dtNow As Date
 
         dtNow = Date.Now
-        ' DayOfWeek counts Sunday as 0. Wednesday (3) moves back 2 days to Monday. On Sunday the
-        ' start becomes the next day, after the end date of today.
-        monday = dtNow.AddDays(-Today.DayOfWeek + 1)
+        ' DayOfWeek counts Sunday as 0. The week starts on Monday: Wednesday (3) moves back 2 days
+        ' and Sunday (0) back 6.
+        monday = dtNow.AddDays(-((Today.DayOfWeek + 6) Mod 7))
         sunday = Today
 
         DTdate1.Value = Format(monday, "yyyy-MM-dd")

@@ -33,6 +33,7 @@ Public Class FrmProdSearch
         '--------------------------------
         '   매출으로 갈땐 한건이면 자동으로 넘어 간다 
         '--------------------------------
+        Me.DGClearAll()
         GradeReset(DGMain, DTS, DT)
 
         Select_Grid() '그리드에 자료를 입력한다 

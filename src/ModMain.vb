@@ -8,7 +8,7 @@ Imports System.Net.Dns
 Imports System.Reflection
 
 Module ModMain
-    Public APP_Path As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+    Public APP_Path As String = Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
     Public SockIp As IPAddress
     Private connStr As String = "Data Source=" + ModMain.APP_Path + "\DBS\dbMain.sdf"
 
@@ -205,7 +205,7 @@ lb_Exit:
             sMsg = sMsg + sOPT & Chr(13)
 
             sGetRslt = GetSQLResult(sMsg)
-            If Trim(sGetRslt) <> "e" Then
+            If Strings.Left(sGetRslt, 1) <> "e" Then
                 SendChois = True
             Else
                 SendChois = False
