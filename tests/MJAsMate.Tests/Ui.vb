@@ -1,0 +1,77 @@
+Imports System.Net
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Answers the modal dialogs that open while it watches: a message box is read and answered with
+''' Answer; one of the program's own forms is handed to OnForm, which must close it.
+''' </summary>
+Public Class Modal
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Forms As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+    Public OnForm As Action(Of Form)
+    Private ReadOnly m_Timer As New Timer With {.Interval = 100}
+
+    Public Sub New(Optional ByVal onForm As Action(Of Form) = Nothing)
+        Me.OnForm = onForm
+        AddHandler m_Timer.Tick, AddressOf Tick
+        m_Timer.Start()
+    End Sub
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
+        If top Is Nothing Then Exit Sub
+        If top.GetType().Name = "MessageBoxForm" Then
+            Messages.Add(CStr(top.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(top)))
+            top.DialogResult = Answer
+        Else
+            Forms.Add(top.Name)
+            m_Timer.Stop()
+            If OnForm Is Nothing Then top.Close() Else OnForm(top)
+            m_Timer.Start()
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_Timer.Dispose()
+    End Sub
+End Class
+
+Public Module Ui
+    Public Const DbName As String = "asmate"
+
+    ''' <summary>
+    ''' Sets the sign-in globals as a successful login sets them (the licence stand-in refuses the
+    ''' login itself), with the vendor site and the AS server at the stand-in on this machine.
+    ''' </summary>
+    Public Sub SignIn(Optional ByVal sUserCode As String = "U01", Optional ByVal sUserName As String = "김기사")
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:8088")
+        ModMain.InitApp()
+        ModMDB_Func.SetOptionValue("DBName", DbName)
+        g_sAppName = "AS메이트"
+        g_sLogginDBName = DbName
+        g_sLogginUCode = sUserCode
+        g_sLogginUName = sUserName
+        g_iLogginOCode = 1
+        g_sLogginOName = "명진테크"
+        SockIp = IPAddress.Loopback
+        ModMain.Option_Variable()
+    End Sub
+
+    ''' <summary>
+    ''' Runs SQL on the stand-in's database to put the sample rows back before a test changes them.
+    ''' </summary>
+    Public Function Sql(ByVal sSql As String) As String
+        Return GetSQLResult(DbName & vbTab & "U01" & vbTab & "002" & vbTab & "1" & vbCr & sSql)
+    End Function
+
+    Public Sub ResetSample()
+        Sql("UPDATE aslist_m SET state = 0, charge = '' WHERE code IN (1001, 1002)")
+        Sql("UPDATE aslist_m SET state = 0, charge = 'U01' WHERE code = 1003")
+        Sql("DELETE FROM aslist_d")
+    End Sub
+End Module
