@@ -68,6 +68,9 @@ Public Class StartTests
                 ModMain.main()
                 Assert.Equal({"이미 프로그램 실행중입니다."}, modal.Messages)
                 Assert.Empty(modal.Forms)
+                ' main ends the program with Application.Exit; a dialog takes the quit it leaves.
+                Dim drain As New Form
+                drain.ShowDialog()
             End Using
         Finally
             first.Kill()

@@ -15,6 +15,7 @@ Public Class Modal
     Public Answer As DialogResult = DialogResult.Yes
     Public OnForm As Action(Of Form)
     Private ReadOnly m_Timer As New Timer With {.Interval = 100}
+    Private ReadOnly m_Busy As New HashSet(Of Form)
 
     Public Sub New(Optional ByVal onForm As Action(Of Form) = Nothing)
         Me.OnForm = onForm
@@ -28,11 +29,17 @@ Public Class Modal
         If top.GetType().Name = "MessageBoxForm" Then
             Messages.Add(CStr(top.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(top)))
             top.DialogResult = Answer
-        Else
+        ElseIf Not m_Busy.Contains(top) Then
+            ' A timer doesn't tick again inside its own Tick, so a new one answers the dialogs
+            ' that OnForm opens in turn.
+            Dim inner As New Timer With {.Interval = 100}
+            AddHandler inner.Tick, AddressOf Tick
+            inner.Start()
+            m_Busy.Add(top)
             Forms.Add(top.Name)
-            m_Timer.Stop()
             If OnForm Is Nothing Then top.Close() Else OnForm(top)
-            m_Timer.Start()
+            m_Busy.Remove(top)
+            inner.Dispose()
         End If
     End Sub
 
