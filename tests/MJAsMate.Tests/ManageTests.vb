@@ -21,11 +21,6 @@ Public Class ManageTests
         Return frm
     End Function
 
-    Private Function Codes(ByVal grid As DataGrid) As String
-        Dim dt As DataTable = CType(grid.DataSource, DataTable)
-        Return String.Join(",", dt.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) r("코드").ToString()))
-    End Function
-
     Private Function OpenFix() As FrmFix
         Dim frm As New FrmFix With {.nASnum = 1003, .m_sCcode = "C003", .m_sCname = "대한문구"}
         frm.Show()
@@ -48,19 +43,7 @@ Public Class ManageTests
         Assert.Equal("1003", Codes(frm.DGMain))
         Assert.Equal("대기", frm.DGMain(0, 0).ToString())
 
-        Dim presets As New Dictionary(Of MenuItem, Date()) From {
-            {frm.MenuItem6, {Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), Today}},
-            {frm.MenuItem7, {New Date(Today.Year, Today.Month, 1), New Date(Today.Year, Today.Month, Date.DaysInMonth(Today.Year, Today.Month))}},
-            {frm.MenuItem8, {New Date(Today.Year, 1, 1), New Date(Today.Year, 12, 31)}},
-            {frm.MenuItem10, {Today.AddDays(-7), Today}},
-            {frm.MenuItem11, {Today.AddMonths(-1), Today}},
-            {frm.MenuItem12, {Today.AddMonths(-6), Today}},
-            {frm.MenuItem13, {Today.AddMonths(-12), Today}}}
-        For Each preset In presets
-            preset.Key.PerformClick()
-            Assert.Equal(preset.Value(0), frm.DTdate1.Value)
-            Assert.Equal(preset.Value(1), frm.DTdate2.Value)
-        Next
+        AssertPeriods({frm.MenuItem6, frm.MenuItem7, frm.MenuItem8, frm.MenuItem10, frm.MenuItem11, frm.MenuItem12, frm.MenuItem13}, frm.DTdate1, frm.DTdate2)
 
         g_sLogginUCode = "U02"
         frm.MenuItem13.PerformClick()

@@ -20,11 +20,6 @@ Public Class OrderTests
         Return frm
     End Function
 
-    Private Function Codes(ByVal grid As DataGrid) As String
-        Dim dt As DataTable = CType(grid.DataSource, DataTable)
-        Return String.Join(",", dt.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) r("코드").ToString()))
-    End Function
-
     <Fact>
     Public Sub MainShowsSignInAndOpensTheScreensAndAsksBeforeClosing()
         Dim frm As New FrmMain
@@ -58,21 +53,10 @@ Public Class OrderTests
     Public Sub PeriodPresetsSetTheDates()
         Dim frm As New FrmOrder
         frm.Show()
-        Dim presets As New Dictionary(Of MenuItem, Date()) From {
-            {frm.MenuItem5, {Today, Today}},
-            {frm.MenuItem6, {Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), Today}},
-            {frm.MenuItem7, {New Date(Today.Year, Today.Month, 1), New Date(Today.Year, Today.Month, Date.DaysInMonth(Today.Year, Today.Month))}},
-            {frm.MenuItem8, {New Date(Today.Year, 1, 1), New Date(Today.Year, 12, 31)}},
-            {frm.MenuItem10, {Today.AddDays(-7), Today}},
-            {frm.MenuItem11, {Today.AddMonths(-1), Today}},
-            {frm.MenuItem12, {Today.AddMonths(-6), Today}},
-            {frm.MenuItem13, {Today.AddMonths(-12), Today}}}
-        For Each preset In presets
-            preset.Key.PerformClick()
-            Assert.Equal(preset.Value(0), frm.DTdate1.Value)
-            Assert.Equal(preset.Value(1), frm.DTdate2.Value)
-            Assert.True(frm.DTdate1.Value <= frm.DTdate2.Value)
-        Next
+        frm.MenuItem5.PerformClick()
+        Assert.Equal(Today, frm.DTdate1.Value)
+        Assert.Equal(Today, frm.DTdate2.Value)
+        AssertPeriods({frm.MenuItem6, frm.MenuItem7, frm.MenuItem8, frm.MenuItem10, frm.MenuItem11, frm.MenuItem12, frm.MenuItem13}, frm.DTdate1, frm.DTdate2)
         frm.Close()
     End Sub
 

@@ -81,4 +81,31 @@ Public Module Ui
         Sql("UPDATE aslist_m SET state = 0, charge = 'U01' WHERE code = 1003")
         Sql("DELETE FROM aslist_d")
     End Sub
+
+    ''' <summary>
+    ''' The AS codes a list shows, in its order.
+    ''' </summary>
+    Public Function Codes(ByVal grid As DataGrid) As String
+        Dim dt As DataTable = CType(grid.DataSource, DataTable)
+        Return String.Join(",", dt.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) r("코드").ToString()))
+    End Function
+
+    ''' <summary>
+    ''' What the period menu's 금주, 금월, 금년, 최근 1주일, 1개월, 6개월 and 1년 give, in that order.
+    ''' </summary>
+    Public Sub AssertPeriods(ByVal items As MenuItem(), ByVal from As DateTimePicker, ByVal till As DateTimePicker)
+        Dim expected As Date()() = {
+            New Date() {Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), Today},
+            New Date() {New Date(Today.Year, Today.Month, 1), New Date(Today.Year, Today.Month, Date.DaysInMonth(Today.Year, Today.Month))},
+            New Date() {New Date(Today.Year, 1, 1), New Date(Today.Year, 12, 31)},
+            New Date() {Today.AddDays(-7), Today},
+            New Date() {Today.AddMonths(-1), Today},
+            New Date() {Today.AddMonths(-6), Today},
+            New Date() {Today.AddMonths(-12), Today}}
+        For i As Integer = 0 To items.Length - 1
+            items(i).PerformClick()
+            Assert.Equal(expected(i)(0), from.Value)
+            Assert.Equal(expected(i)(1), till.Value)
+        Next
+    End Sub
 End Module
