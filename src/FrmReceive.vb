@@ -33,7 +33,7 @@ Public Class FrmReceive
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        Dim conn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" + APP_Path + "\DBS\dbMain.sdf")
+        Dim conn As New System.Data.SqlServerCe.SqlCeConnection(ModMDB_Func.connStr)
         Try
             If Val(TxtMoney.Text) = 0 Then
                 MyMsgBox("입금액을 입력해 주십시요.")

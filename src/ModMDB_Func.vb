@@ -8,7 +8,7 @@ Imports System.Data.SqlServerCe
 
 Module ModMDB_Func
 
-    Dim connStr As String = "Data Source=" + ModMain.APP_Path + "\DBS\dbMain.sdf"
+    Friend connStr As String = "Data Source=" + ModMain.APP_Path + "\DBS\dbMain.sdf"
     Dim cmd As SqlCeCommand
 
     Public Function GetOptionValue(ByVal strKey As String, Optional ByVal defaultVal As String = "") As String
