@@ -324,9 +324,14 @@ Public Class FrmFix
     ''' <summary>
     ''' The keypad opens unless g_bNumView is False, and the flag is set back to True afterwards, so
     ''' False suppresses it for one focus only. Moving focus to the grid lets the next tap on the
-    ''' box raise GotFocus again.
+    ''' box raise GotFocus again. The keypad opens once the focus change has finished: Mono raises
+    ''' GotFocus again for the same tap.
     ''' </summary>
     Private Sub TxtMoney_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMoney.GotFocus
+        Me.BeginInvoke(New MethodInvoker(AddressOf ShowNum))
+    End Sub
+
+    Private Sub ShowNum()
         If g_bNumView = True Then
             g_sNum = TxtMoney.Text
             FrmNum.ShowDialog()
@@ -430,7 +435,7 @@ Public Class FrmFix
 
     Private Sub BtnDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDel.Click
 
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MyMsgBox("삭제 할 데이터가 없습니다.")
             Exit Sub
         End If
@@ -471,7 +476,7 @@ Public Class FrmFix
             Dim Ret As String     '전송 결과
             Dim i As Integer
             Dim SqlStr As String
-            If DGMain.VisibleRowCount = 0 Then
+            If DT.Rows.Count = 0 Then
                 MyMsgBox("전송 데이타가 없습니다.")
                 Exit Sub
             End If
@@ -531,7 +536,7 @@ Public Class FrmFix
 
 #Region " 영수증 출력 "
     Private Sub BtnPrt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPrt.Click
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MessageBox.Show("출력할 데이터가 없습니다.")
             Exit Sub
         End If

@@ -386,7 +386,7 @@ Public Class FrmManage
 
     Private Sub BtnCancle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancle.Click
         '/// AS기사 재정의
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If
@@ -437,7 +437,7 @@ Public Class FrmManage
     End Sub
 
     Private Sub BtnDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDetail.Click
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If
@@ -456,7 +456,7 @@ Public Class FrmManage
     End Sub
 
     Private Sub BtnManage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnManage.Click
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If
@@ -480,7 +480,7 @@ Public Class FrmManage
 
     Private Sub BtnCus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCus.Click
         '/// 고객조회
-        If DGMain.VisibleRowCount = 0 Then
+        If DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If

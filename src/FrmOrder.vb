@@ -434,9 +434,14 @@ Public Class FrmOrder
 
     ''' <summary>
     ''' Focus is moved to the grid so the text box never keeps it and the keypad opens again on the
-    ''' next tap. While g_bNumView is off, the box only takes g_sNum and no dialog opens.
+    ''' next tap. While g_bNumView is off, the box only takes g_sNum and no dialog opens. The keypad
+    ''' opens once the focus change has finished: Mono raises GotFocus again for the same tap.
     ''' </summary>
     Private Sub TxtRec_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRec.GotFocus
+        Me.BeginInvoke(New MethodInvoker(AddressOf ShowNum))
+    End Sub
+
+    Private Sub ShowNum()
         If g_bNumView = True Then
             g_sNum = TxtRec.Text
             FrmNum.ShowDialog()
@@ -469,7 +474,7 @@ Public Class FrmOrder
 
     Private Sub BtnDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDetail.Click
         ' Stops before CurrentCell is read on an empty grid.
-        If Me.DGMain.VisibleRowCount = 0 Then
+        If Me.DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If
@@ -517,7 +522,7 @@ Public Class FrmOrder
     End Sub
 
     Private Sub BtnChois_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChois.Click
-        If Me.DGMain.VisibleRowCount = 0 Then
+        If Me.DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If
@@ -554,7 +559,7 @@ Public Class FrmOrder
     End Sub
 
     Private Sub BtnCus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCus.Click
-        If Me.DGMain.VisibleRowCount = 0 Then
+        If Me.DT.Rows.Count = 0 Then
             MyMsgBox("내역이 없습니다.")
             Exit Sub
         End If

@@ -20,9 +20,13 @@ Public Class FrmReceive
     End Sub
 
     ''' <summary>
-    ''' Opens the keypad as FrmFix.TxtMoney does.
+    ''' Opens the keypad as FrmFix.TxtMoney does, once the focus change has finished.
     ''' </summary>
     Private Sub TxtMoney_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMoney.GotFocus
+        Me.BeginInvoke(New MethodInvoker(AddressOf ShowNum))
+    End Sub
+
+    Private Sub ShowNum()
         If g_bNumView = True Then
             g_sNum = TxtMoney.Text
             FrmNum.ShowDialog()

@@ -70,6 +70,13 @@ Public Class ManageTests
         End Using
         Assert.Equal("", Codes(frm.DGMain))
         Assert.Equal("", GetRecordSVR("aslist_m", "charge", "code = 1003"))
+        Using modal As New Modal()
+            frm.BtnDetail.PerformClick()
+            frm.BtnCus.PerformClick()
+            frm.BtnManage.PerformClick()
+            frm.BtnCancle.PerformClick()
+            Assert.Equal({"내역이 없습니다.", "내역이 없습니다.", "내역이 없습니다.", "내역이 없습니다."}, modal.Messages)
+        End Using
 
         ResetSample()
         frm.BtnSelect.PerformClick()
@@ -210,6 +217,12 @@ Public Class ManageTests
     <Fact>
     Public Sub EntryAddsAndRemovesRowsAndSendingNeedsTheServer()
         Dim fix As FrmFix = OpenFix()
+        Using modal As New Modal()
+            fix.BtnDel.PerformClick()
+            fix.BtnSend.PerformClick()
+            fix.BtnPrt.PerformClick()
+            Assert.Equal({"삭제 할 데이터가 없습니다.", "전송 데이타가 없습니다.", "출력할 데이터가 없습니다."}, modal.Messages)
+        End Using
         Using modal As New Modal(Sub(f)
                                      Dim num As FrmNum = CType(f, FrmNum)
                                      num.BtnNum2.PerformClick()
@@ -225,7 +238,7 @@ Public Class ManageTests
             fix.BtnInsert.PerformClick()
             fix.TxtASnum.Text = "1003"
             fix.DGMain.Focus()
-            fix.TxtMoney.Focus()
+            TapBox(fix.TxtMoney)
             fix.TxtMemo.Text = "콤프레셔 교체"
             fix.BtnInsert.PerformClick()
             fix.ChkFree.Checked = True

@@ -82,13 +82,14 @@ Public Class OrderTests
                                      num.BtnApply.PerformClick()
                                  End Sub)
             frm.DGMain.Focus()
-            frm.TxtRec.Focus()
+            TapBox(frm.TxtRec)
             Assert.Equal("1002", frm.TxtRec.Text)
             frm.BtnSelect.PerformClick()
             Assert.Equal("1002", Codes(frm.DGMain))
 
             modal.OnForm = Sub(f) CType(f, FrmNum).BtnClose.PerformClick()
             frm.BtnClear.PerformClick()
+            Application.DoEvents()
             Assert.Equal({"FrmNum", "FrmNum"}, modal.Forms)
         End Using
         Assert.Equal("", frm.TxtRec.Text)
@@ -99,12 +100,11 @@ Public Class OrderTests
         frm.DTdate2.Value = Today.AddDays(11)
         frm.BtnSelect.PerformClick()
         Assert.Equal("", Codes(frm.DGMain))
-        ' The desktop grid keeps an empty new-row line, so the empty list is refused by its code checks.
         Using modal As New Modal()
             frm.BtnDetail.PerformClick()
             frm.BtnChois.PerformClick()
             frm.BtnCus.PerformClick()
-            Assert.Equal({"코드가 정확하지 않습니다.", "코드가 정확하지 않습니다.", "고객코드가 정확하지 않습니다."}, modal.Messages)
+            Assert.Equal({"내역이 없습니다.", "내역이 없습니다.", "내역이 없습니다."}, modal.Messages)
         End Using
 
         SockIp = IPAddress.Parse("127.0.0.3")

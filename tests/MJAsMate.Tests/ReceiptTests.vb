@@ -42,7 +42,7 @@ Public Class ReceiptTests
                                      shown.Add(rcv.TxtName.Text & "|" & rcv.TxtCode.Text & "|" & rcv.TxtMoney.Text)
                                      rcv.BtnSave.PerformClick()
                                      shown.Add(rcv.Visible.ToString())
-                                     rcv.TxtMoney.Focus()
+                                     TapBox(rcv.TxtMoney)
                                      rcv.BtnSave.PerformClick()
                                      If rcv.Visible Then rcv.BtnClose.PerformClick()
                                  End Sub)
@@ -52,6 +52,7 @@ Public Class ReceiptTests
             fix.BtnReceipt.PerformClick()
             fix.Close()
             Assert.Equal({"입금액을 입력해 주십시요.", "입금 내역이 저장 되었습니다.", "입금액을 입력해 주십시요.", "입금 내역이 저장 되었습니다."}, modal.Messages)
+            Assert.Equal({"FrmReceive", "FrmNum", "FrmReceive", "FrmNum"}, modal.Forms)
         End Using
         Assert.Equal({"대한문구|C003|", "True", "대한문구|C003|", "True"}, shown)
         Assert.Equal(before + 2, GetSQLCount("pdacard", "username = '대한문구' AND appprice = 30000 AND gubun = 0 AND appdate LIKE '" & Format(Now, "yyyy-MM-dd") & " %'"))

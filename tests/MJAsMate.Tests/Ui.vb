@@ -83,6 +83,16 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' A tap on a box as the mouse gives it under Mono: button down and up, then what they queue.
+    ''' </summary>
+    Public Sub TapBox(ByVal box As TextBox)
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        wndProc.Invoke(box, {Message.Create(box.Handle, &H201, New IntPtr(1), New IntPtr(&H50005))})
+        wndProc.Invoke(box, {Message.Create(box.Handle, &H202, IntPtr.Zero, New IntPtr(&H50005))})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
     ''' The AS codes a list shows, in its order.
     ''' </summary>
     Public Function Codes(ByVal grid As DataGrid) As String
