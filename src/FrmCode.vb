@@ -87,9 +87,8 @@ Public Class FrmCode
             sSQL = sSQL & " AND a.part = " & CStr(m_iGubun)
             If Trim(m_sSearchTxt) <> "" Then
                 sSQL = sSQL & " AND (a.name like '%" & Replace(m_sSearchTxt, "'", "''") & "%' "
-                ' Val turns non-numeric text into 0, so a word search also matches code 0. Text
-                ' such as "12ab" compares as 12.
-                sSQL = sSQL & " OR a.code = " & CStr(Val(m_sSearchTxt))
+                ' Only a number is also matched against the code.
+                If IsNumeric(m_sSearchTxt) Then sSQL = sSQL & " OR a.code = " & CStr(Val(m_sSearchTxt))
                 sSQL = sSQL & ")"
             End If
             sSQL = sSQL & " ORDER BY a.code "
@@ -155,6 +154,8 @@ Public Class FrmCode
     Private Sub DGClearAll()
         ' reset records
         Try
+            ' A sort set by a header tap would outlive its column and break the next list.
+            CType(CType(BindingContext(DT), CurrencyManager).List, DataView).Sort = ""
             DT.Columns.Clear()
             DTS.Tables.Clear()
         Catch Ex As Exception
@@ -284,6 +285,8 @@ Public Class FrmCode
         '선택된 DataGrid Row설정...
         Dim Row As Integer = DGMain.CurrentCell.RowNumber
         If Row < 0 Then Exit Sub
+        ' A tap on a header or below the rows picks nothing.
+        If DGMain.HitTest(DGMain.PointToClient(Control.MousePosition)).Type <> DataGrid.HitTestType.Cell Then Exit Sub
         DGMain.Select(Row)
 
         m_sCodeName = DGMain.Item(Row, 1).ToString

@@ -24,9 +24,11 @@ Public Class FrmFix
     ''' <summary>
     ''' Load adds the columns and the table again. Re-adding a column name that already exists, or a
     ''' table that already belongs to a DataSet, throws, so both are cleared when the form closes.
+    ''' A sort set by a header tap would outlive its column and break the next entry, so it goes first.
     ''' </summary>
     Private Sub DGClearAll()
         Try
+            CType(CType(BindingContext(DT), CurrencyManager).List, DataView).Sort = ""
             DT.Columns.Clear()
             DTS.Tables.Clear()
 
@@ -443,9 +445,9 @@ Public Class FrmFix
             Exit Sub
         End If
         ' Rows are never accepted, so Delete on an added row removes it from the table outright.
-        ' That keeps the grid row numbers and DT.Rows indexes aligned, and lowers DT.Rows.Count,
-        ' which the send and print loops use.
-        DTS.Tables("ASinsert").Rows(DGMain.CurrentCell.RowNumber).Delete() '행 삭제하기
+        ' The grid row number indexes the grid's own list, in the order it shows.
+        ' Removing the row lowers DT.Rows.Count, which the send and print loops use.
+        CType(BindingContext(DT), CurrencyManager).List(DGMain.CurrentCell.RowNumber).Delete() '행 삭제하기
         Call MessageDel()
     End Sub
 
@@ -622,7 +624,7 @@ Public Class FrmFix
 
     ''' <summary>
     ''' Looks up the supplier (office code 1) and the customer by m_sCcode, opens the printer,
-    ''' spools the receipt and prints it. Every exception is swallowed by the empty Catch.
+    ''' spools the receipt and prints it. Any exception is shown as a message.
     ''' </summary>
     Private Sub Woosim_Basic()
 
@@ -675,8 +677,8 @@ Public Class FrmFix
             str = GetSQLResult(sSQL)
             ' Reply rules: a first character of "e" means error, and "s" alone means no row was
             ' found. Otherwise the first character is dropped and the rest is tab-separated fields
-            ' with an optional trailing CR. An empty reply makes Substring throw, and the empty
-            ' Catch then ends the receipt with no message.
+            ' with an optional trailing CR. An empty reply makes Substring throw, and the Catch
+            ' then ends the receipt with its message.
             If str.Substring(0, 1) = "e" Then
                 MyMsgBox("전송데이타에 문제가 발생했습니다.")
                 Exit Sub
@@ -826,6 +828,7 @@ Public Class FrmFix
                 MessageBox.Show("출력 데이타 전송" & PrtRes.ToString & "Byte")
             Else
                 MessageBox.Show("출력에 실패했습니다.")
+                ClosePrinter()
                 Exit Sub
             End If
 
@@ -837,6 +840,7 @@ Public Class FrmFix
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

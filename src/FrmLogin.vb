@@ -41,7 +41,7 @@ Public Class FrmLogin
 
         sResult = Replace(GetSQLResult(sSQL), vbCr, "")
 
-        dblVer = Val(sResult)
+        dblVer = Val(Mid(sResult, 2))
 
         If dblVer <> g_sDBUpGradeVer Then
             MsgBox("PDA 프로그램이 업그레이드 되었습니다. " & Chr(&H27) & "메뉴>>최신버젼 재설치" & Chr(&H27) & " 메뉴를 이용하여 최신버젼을 설치하세요.")
@@ -89,7 +89,7 @@ Public Class FrmLogin
 
             Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-            SockIp = System.Net.IPAddress.Parse(GetInjungServerIP())
+            System.Net.IPAddress.TryParse(GetInjungServerIP(), SockIp)
             If SockIp Is Nothing Then
                 MsgBox("인증서버 IP 체크 오류, 인터넷 연결을 확인 후 재시도 하세요.")
                 Exit Sub
@@ -137,11 +137,12 @@ Public Class FrmLogin
                 Next
 
                 Call SetOptionValue("LoginID", UCase(TxtLoginID.Text))
-                Call SetOptionValue("LoginPW", UCase(TxtLoginPW.Text))
 
                 If ChkSave.Checked = True Then
+                    Call SetOptionValue("LoginPW", UCase(TxtLoginPW.Text))
                     Call SetOptionValue("LoginSave", "1")
                 Else
+                    Call SetOptionValue("LoginPW", "")
                     Call SetOptionValue("LoginSave", "0")
                 End If
 

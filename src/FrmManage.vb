@@ -404,10 +404,9 @@ Public Class FrmManage
 
             If SendChois(nMainCode.ToString, "2") Then
                 MyMsgBox("선택 취소 완료")
-                ' The grid row number is used directly as the table row index, so this relies on
-                ' the grid listing DT rows in their stored order. The row is removed locally
-                ' instead of re-querying.
-                DTS.Tables("Manage").Rows(DGMain.CurrentCell.RowNumber).Delete()
+                ' The grid row number indexes the grid's own list, in the order it shows. The row
+                ' is removed locally instead of re-querying.
+                CType(BindingContext(DTS.Tables("Manage")), CurrencyManager).List(DGMain.CurrentCell.RowNumber).Delete()
             Else
                 MyMsgBox("취소오류!!!")
                 Exit Sub

@@ -126,6 +126,7 @@ Public Class FrmOption
             Me.Close()
 
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
             MsgBox(ex.Message)
         End Try
 

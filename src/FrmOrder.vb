@@ -550,7 +550,7 @@ Public Class FrmOrder
                     MyMsgBox("선택완료")
                     ' The claimed row is removed locally so it cannot be claimed again before the
                     ' next query.
-                    DTS.Tables("Order").Rows(Me.DGMain.CurrentCell.RowNumber).Delete()
+                    CType(BindingContext(DTS.Tables("Order")), CurrencyManager).List(Me.DGMain.CurrentCell.RowNumber).Delete()
                 Else
                     MyMsgBox("선택오류!!!")
                 End If

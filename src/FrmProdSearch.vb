@@ -80,6 +80,8 @@ Public Class FrmProdSearch
 
     Private Sub DGClearAll()
         Try
+            ' A sort set by a header tap would outlive its column and break the next list.
+            CType(CType(BindingContext(DT), CurrencyManager).List, DataView).Sort = ""
             DT.Columns.Clear()
             DTS.Tables.Clear()
         Catch ex As Exception
@@ -261,6 +263,8 @@ Public Class FrmProdSearch
         If iRow < 0 Then
             Exit Sub
         End If
+        ' A tap on a header or below the rows picks nothing.
+        If DGMain.HitTest(DGMain.PointToClient(Control.MousePosition)).Type <> DataGrid.HitTestType.Cell Then Exit Sub
         DGMain.Select(iRow)
 
         sPname = DGMain.Item(iRow, COL_상품명).ToString

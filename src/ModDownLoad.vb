@@ -44,6 +44,8 @@ Module ModDownLoad
                 End If
             Loop
         Catch ex As System.Exception
+            If File IsNot Nothing Then File.Close()
+            If Response IsNot Nothing Then Response.Close()
             MessageBox.Show("인터넷 연결을 확인 후 재시도 하세요.", "인터넷 연결오류")
             g_bInternet = False
             Exit Function

@@ -45,10 +45,10 @@ Module ModMDB_Func
 
             If GetSQLCount("options", "code = '" & Replace(strKey, "'", "''") & "'") = False Then
                 sSql = "INSERT INTO options (code, detail) VALUES ('" & Replace(strKey, "'", "''") & "', '" & Replace(sValue, "'", "''") & "')"
-                SQLEXECUTE(sSql)
+                SetOptionValue = SQLEXECUTE(sSql)
             Else
                 sSql = "UPDATE options SET detail = '" & Replace(sValue, "'", "''") & "' WHERE code = '" & Replace(strKey, "'", "''") & "'"
-                SQLEXECUTE(sSql)
+                SetOptionValue = SQLEXECUTE(sSql)
             End If
 
         Catch ex As Exception
@@ -106,7 +106,7 @@ Module ModMDB_Func
             GetSQLCount = 0
 
         Finally
-            sdr.Close()
+            If sdr Is Nothing = False Then sdr.Close()
             conn.Close()
         End Try
     End Function
@@ -122,6 +122,7 @@ Module ModMDB_Func
             sdr = cmd.ExecuteReader
 
         Catch ex As Exception
+            If conn Is Nothing = False Then conn.Close()
             Exit Sub
         Finally
             cmd.Dispose()

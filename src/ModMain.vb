@@ -54,11 +54,13 @@ Module ModMain
             If bCreate = True Then
                 MsgBox("이미 프로그램 실행중입니다.")
                 Application.Exit()
+                Exit Sub
             End If
             '중복실행체크
 
             If InitApp() = False Then
                 Application.Exit()
+                Exit Sub
             End If
 
 
@@ -96,23 +98,22 @@ Module ModMain
             InitApp = True
         Else
             Directory.CreateDirectory(APP_Path + "\DBS")
-            CreateDB()
-            CreateTable()
-            InitApp = True
+            InitApp = CreateDB() AndAlso CreateTable()
         End If
     End Function
 
 
     Public Function GetInjungServerIP() As String
-        Dim Request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://www.vendor.example/download/cs_dbip.txt")
-
-        Dim reader As New System.IO.StreamReader(Request.GetResponse().GetResponseStream())
-        Dim readerstream As String
-
-        readerstream = reader.ReadToEnd
-
         GetInjungServerIP = ""
         Try
+            Dim Request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://www.vendor.example/download/cs_dbip.txt")
+
+            Dim reader As New System.IO.StreamReader(Request.GetResponse().GetResponseStream())
+            Dim readerstream As String
+
+            readerstream = reader.ReadToEnd
+            reader.Close()
+
             readerstream = readerstream.Replace("<?xml version=""1.0"" encoding=""utf-8""?>", String.Empty)
 
             GetInjungServerIP = readerstream.ToString

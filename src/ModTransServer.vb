@@ -24,7 +24,11 @@ Module ModTransServer
             netstream = tcpclient.GetStream
             byteArr = System.Text.Encoding.Default.GetBytes(SendMsg.ToCharArray)
             netstream.Write(byteArr, 0, byteArr.Length)
-            nRead = netstream.Read(Buffer, 0, Buffer.Length - 1)
+            ' The server closes the connection after its reply, so everything up to then is read.
+            Dim received As New MemoryStream()
+            netstream.CopyTo(received)
+            Buffer = received.ToArray()
+            nRead = Buffer.Length
 
             Try
                 strTmp = System.Text.Encoding.Default.GetString(Buffer, 0, nRead)
@@ -38,6 +42,7 @@ Module ModTransServer
 
         Finally
             If (tcpclient Is Nothing = False) Then
+                tcpclient.Close()
                 tcpclient = Nothing
             End If
         End Try
@@ -67,7 +72,7 @@ Module ModTransServer
                 tmpRslt = ""
                 Return tmpRslt
             ElseIf (tmpRslt = "s") Then
-
+                tmpRslt = ""
             Else
 
                 tmpRslt = tmpRslt.Substring(1)

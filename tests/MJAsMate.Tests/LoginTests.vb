@@ -50,7 +50,7 @@ Public Class LoginTests
             frm.Show()
             frm.TxtLoginID.Text = "kim"
             frm.ImgBtnLogin.PerformClick()
-            Assert.Equal({"로그인 실패!!!"}, modal.Messages)
+            Assert.Equal({"인증서버 IP 체크 오류", "인증서버 IP 체크 오류, 인터넷 연결을 확인 후 재시도 하세요."}, modal.Messages)
             frm.Close()
         End Using
     End Sub

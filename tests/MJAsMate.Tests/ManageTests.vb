@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.Reflection
 
 ''' <summary>
 ''' Jobs 12 to 15: my AS list, giving back a claim, the processing entry with its searches, and
@@ -26,11 +25,6 @@ Public Class ManageTests
         frm.Show()
         Return frm
     End Function
-
-    Private Sub Tap(ByVal grid As DataGrid, ByVal nRow As Integer)
-        grid.CurrentCell = New DataGridCell(nRow, 0)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {EventArgs.Empty})
-    End Sub
 
     <Fact>
     Public Sub MyListShowsThePendingClaimsOfTheUserInThePeriod()
@@ -86,6 +80,18 @@ Public Class ManageTests
             Assert.Equal({"해당 AS를 선택 취소 하시겠습니까?", "취소오류!!!"}, modal.Messages)
         End Using
         Assert.Equal("1003", Codes(frm.DGMain))
+
+        ' Sorted by date with a header tap, the first row shown is 1003: that one goes.
+        SockIp = IPAddress.Loopback
+        Sql("UPDATE aslist_m SET charge = 'U01' WHERE code = 1002")
+        frm.BtnSelect.PerformClick()
+        TapHeader(frm.DGMain, 1)
+        frm.DGMain.CurrentCell = New DataGridCell(0, 0)
+        Using modal As New Modal()
+            frm.BtnCancle.PerformClick()
+        End Using
+        Assert.Equal("1002", Codes(frm.DGMain))
+        Assert.Equal("", GetRecordSVR("aslist_m", "charge", "code = 1003"))
         frm.Close()
     End Sub
 
@@ -122,6 +128,8 @@ Public Class ManageTests
                                      fix.TxtPname.Text = "냉장고"
                                      fix.BtnProd.PerformClick()
                                      fix.BtnInsert.PerformClick()
+                                     fix.BtnInsert.PerformClick()
+                                     TapHeader(fix.DGMain, 0)
                                      fix.BtnSend.PerformClick()
                                      fix.MenuItem2.PerformClick()
                                  End Sub)
@@ -135,7 +143,7 @@ Public Class ManageTests
         Assert.Equal({"1003|대한문구", "1001|한빛식당"}, seen)
         Assert.Equal("", Codes(frm.DGMain))
         Assert.Equal("s9" & vbCr & "9" & vbCr, Sql("SELECT state FROM aslist_m WHERE code IN (1001, 1003)"))
-        Assert.Equal("s1001" & vbTab & "P01" & vbTab & "C001" & vbCr & "1003" & vbTab & "P01" & vbTab & "C003" & vbCr, Sql("SELECT mcode, pcode, ccode FROM aslist_d ORDER BY mcode"))
+        Assert.Equal("s1001" & vbTab & "2" & vbCr & "1003" & vbTab & "2" & vbCr, Sql("SELECT mcode, COUNT(*) FROM aslist_d WHERE pcode = 'P01' GROUP BY mcode ORDER BY mcode"))
         frm.Close()
     End Sub
 
@@ -147,7 +155,14 @@ Public Class ManageTests
                           p.DGMain.CurrentCell = New DataGridCell(2, 0)
                           p.BtnSelect.PerformClick()
                       End Sub)
-        picks.Enqueue(Sub(p) Tap(p.DGMain, 1))
+        ' A header tap sorts the list and a tap below the rows picks nothing; the next list comes
+        ' unsorted.
+        picks.Enqueue(Sub(p)
+                          TapHeader(p.DGMain, 1)
+                          TapAt(p.DGMain, 50, p.DGMain.Height - 30)
+                          p.BtnClose.PerformClick()
+                      End Sub)
+        picks.Enqueue(Sub(p) TapRow(p.DGMain, 1))
         picks.Enqueue(Sub(p) p.BtnClose.PerformClick())
         picks.Enqueue(Sub(p) p.MenuItem1.PerformClick())
         Using modal As New Modal(Sub(f) picks.Dequeue()(CType(f, FrmProdSearch)))
@@ -161,13 +176,15 @@ Public Class ManageTests
             Assert.Equal("에어컨 AC-20|P02", fix.TxtPname.Text & "|" & fix.TxtPcode.Text)
             fix.TxtPname.Text = ""
             fix.BtnProd.PerformClick()
+            Assert.Equal("|P02", fix.TxtPname.Text & "|" & fix.TxtPcode.Text)
+            fix.BtnProd.PerformClick()
             Assert.Equal("세탁기 WM-15|P03", fix.TxtPname.Text & "|" & fix.TxtPcode.Text)
             fix.TxtPname.Text = ""
             fix.BtnProd.PerformClick()
             Assert.Equal("|P03", fix.TxtPname.Text & "|" & fix.TxtPcode.Text)
             fix.BtnProd.PerformClick()
             Assert.Equal({"검색된 상품이 없습니다."}, modal.Messages)
-            Assert.Equal(4, modal.Forms.Count)
+            Assert.Equal(5, modal.Forms.Count)
         End Using
         Assert.Equal("냉장고 RF-900|P01", fix.TxtPname.Text & "|" & fix.TxtPcode.Text)
         fix.BtnPClear.PerformClick()
@@ -185,8 +202,13 @@ Public Class ManageTests
                           c.MenuItem1.PerformClick()
                       End Sub)
         picks.Enqueue(Sub(c)
+                          TapHeader(c.DGMain, 1)
+                          TapAt(c.DGMain, 50, c.DGMain.Height - 30)
+                          c.BtnClose.PerformClick()
+                      End Sub)
+        picks.Enqueue(Sub(c)
                           headers.Add(c.DGMain.TableStyles(0).GridColumnStyles(1).HeaderText)
-                          Tap(c.DGMain, 1)
+                          TapRow(c.DGMain, 1)
                       End Sub)
         picks.Enqueue(Sub(c) c.BtnClose.PerformClick())
         Using modal As New Modal(Sub(f) picks.Dequeue()(CType(f, FrmCode)))
@@ -197,6 +219,9 @@ Public Class ManageTests
             fix.TxtPcode.Text = "P01"
             fix.BtnResion.PerformClick()
             Assert.Equal("냉매 누설|2", fix.TxtRname.Text & "|" & fix.TxtRcode.Text)
+            fix.TxtRname.Text = ""
+            fix.BtnResion.PerformClick()
+            Assert.Equal("|2", fix.TxtRname.Text & "|" & fix.TxtRcode.Text)
             fix.BtnResult.PerformClick()
             Assert.Equal("냉매 충전|12|50000", fix.TxtTname.Text & "|" & fix.TxtTcode.Text & "|" & fix.TxtMoney.Text)
             fix.BtnResult.PerformClick()
@@ -238,10 +263,12 @@ Public Class ManageTests
             fix.BtnInsert.PerformClick()
             fix.TxtASnum.Text = "1003"
             fix.DGMain.Focus()
-            TapBox(fix.TxtMoney)
+            TapAt(fix.TxtMoney)
             fix.TxtMemo.Text = "콤프레셔 교체"
             fix.BtnInsert.PerformClick()
             fix.ChkFree.Checked = True
+            fix.TxtRname.Text = "냉매 누설"
+            fix.TxtRcode.Text = "2"
             fix.BtnInsert.PerformClick()
             Assert.Equal({"상품을 검색 하세요.", "AS번호가 정상적이지 않습니다."}, modal.Messages)
             Assert.Equal({"FrmNum"}, modal.Forms)
@@ -252,12 +279,14 @@ Public Class ManageTests
         Assert.Equal("", fix.TxtMoney.Text)
 
         Using modal As New Modal With {.Answer = DialogResult.No}
-            fix.DGMain.CurrentCell = New DataGridCell(1, 0)
+            ' Sorted by cause with a header tap, the first row shown is the free one: that one goes.
+            TapHeader(fix.DGMain, 1)
+            fix.DGMain.CurrentCell = New DataGridCell(0, 0)
             fix.BtnDel.PerformClick()
             Assert.Equal(2, dt.Rows.Count)
             modal.Answer = DialogResult.Yes
             fix.BtnDel.PerformClick()
-            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal("25000", dt.Rows(0)(3))
 
             ' The server can't be reached: the rows stay to be sent again.
             SockIp = IPAddress.Parse("127.0.0.3")

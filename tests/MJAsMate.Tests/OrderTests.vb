@@ -82,7 +82,7 @@ Public Class OrderTests
                                      num.BtnApply.PerformClick()
                                  End Sub)
             frm.DGMain.Focus()
-            TapBox(frm.TxtRec)
+            TapAt(frm.TxtRec)
             Assert.Equal("1002", frm.TxtRec.Text)
             frm.BtnSelect.PerformClick()
             Assert.Equal("1002", Codes(frm.DGMain))
@@ -173,6 +173,16 @@ Public Class OrderTests
             Assert.Equal({"해당 AS를 선택 하시겠습니까?", "선택오류!!!"}, modal.Messages)
         End Using
         Assert.Equal("1004,1001", Codes(frm.DGMain))
+
+        ' Sorted by time with a header tap, the first row shown is 1001: that one goes.
+        SockIp = IPAddress.Loopback
+        Sql("UPDATE aslist_m SET charge = '' WHERE code = 1001")
+        TapHeader(frm.DGMain, 2)
+        frm.DGMain.CurrentCell = New DataGridCell(0, 0)
+        Using modal As New Modal()
+            frm.BtnChois.PerformClick()
+        End Using
+        Assert.Equal("1004", Codes(frm.DGMain))
         frm.Close()
     End Sub
 

@@ -42,7 +42,7 @@ Public Class ReceiptTests
                                      shown.Add(rcv.TxtName.Text & "|" & rcv.TxtCode.Text & "|" & rcv.TxtMoney.Text)
                                      rcv.BtnSave.PerformClick()
                                      shown.Add(rcv.Visible.ToString())
-                                     TapBox(rcv.TxtMoney)
+                                     TapAt(rcv.TxtMoney)
                                      rcv.BtnSave.PerformClick()
                                      If rcv.Visible Then rcv.BtnClose.PerformClick()
                                  End Sub)

@@ -18,7 +18,15 @@ Public Class ServerTests
         Assert.StartsWith("e", GetSQLResult(sHead & "SELECT nothing FROM nowhere"))
         Assert.Equal("U01", GetRecordSVR("aslist_m", "charge", "code = 1003"))
         Assert.Equal("", GetRecordSVR("aslist_m", "charge", "code = 1001"))
+        Assert.Equal("", GetRecordSVR("aslist_m", "charge", "code = 9999"))
         Assert.Equal("", GetRecordSVR("nowhere", "charge"))
+        ' A reply longer than one read comes whole, and each call lets its connection go.
+        Assert.Equal("s" & New String("가"c, 20000) & vbCr, GetSQLResult(sHead & "SELECT REPEAT('가', 20000)"))
+        Dim nHandles As Integer = IO.Directory.GetFileSystemEntries("/proc/self/fd").Length
+        For i As Integer = 1 To 10
+            GetSQLResult(sHead & "SELECT 1")
+        Next
+        Assert.InRange(IO.Directory.GetFileSystemEntries("/proc/self/fd").Length, 0, nHandles + 2)
 
         SockIp = IPAddress.Parse("127.0.0.3")
         Assert.StartsWith("e", GetSQLResult(sHead & "SELECT 1, 2"))

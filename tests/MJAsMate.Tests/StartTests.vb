@@ -27,6 +27,14 @@ Public Class StartTests
         ' A second CreateDB on an existing store fails, as SQL Server Compact's does.
         Assert.False(CreateDB())
         Assert.False(SQLEXECUTE("SELECT * FROM nowhere"))
+        ' Without its table a setting can't be stored, and says so.
+        Assert.True(SQLEXECUTE("DROP TABLE options"))
+        Try
+            Assert.Equal(0L, GetSQLCount("options"))
+            Assert.False(SetOptionValue("PrtMemo", "감사"))
+        Finally
+            Directory.Delete(Path.Combine(APP_Path, "DBS"), True)
+        End Try
     End Sub
 
     <Fact>
@@ -60,6 +68,8 @@ Public Class StartTests
     Public Sub SecondStartSaysItIsRunningAndOpensNoLogin()
         InitApp()
         SetOptionValue("DBName", "asmate")
+        g_sLogginDBName = ""
+        g_bAttestation = False
         Dim first As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(APP_Path, "MJ_AsMate.exe") & """") With {.UseShellExecute = False})
         Try
             Threading.Thread.Sleep(5000)
@@ -68,6 +78,7 @@ Public Class StartTests
                 ModMain.main()
                 Assert.Equal({"이미 프로그램 실행중입니다."}, modal.Messages)
                 Assert.Empty(modal.Forms)
+                Assert.False(g_bAttestation)
                 ' main ends the program with Application.Exit; a dialog takes the quit it leaves.
                 Dim drain As New Form
                 drain.ShowDialog()

@@ -83,13 +83,26 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' A tap on a box as the mouse gives it under Mono: button down and up, then what they queue.
+    ''' A tap at x, y on a control as the mouse gives it under Mono: the pointer moves there, the
+    ''' button goes down and up, then what they queue runs.
     ''' </summary>
-    Public Sub TapBox(ByVal box As TextBox)
+    Public Sub TapAt(ByVal ctl As Control, Optional ByVal x As Integer = 5, Optional ByVal y As Integer = 5)
         Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
-        wndProc.Invoke(box, {Message.Create(box.Handle, &H201, New IntPtr(1), New IntPtr(&H50005))})
-        wndProc.Invoke(box, {Message.Create(box.Handle, &H202, IntPtr.Zero, New IntPtr(&H50005))})
+        Cursor.Position = ctl.PointToScreen(New Drawing.Point(x, y))
+        wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H201, New IntPtr(1), New IntPtr(y << 16 Or x))})
+        wndProc.Invoke(ctl, {Message.Create(ctl.Handle, &H202, IntPtr.Zero, New IntPtr(y << 16 Or x))})
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A tap on a column's header, which sorts the grid by it, and a tap on a row.
+    ''' </summary>
+    Public Sub TapHeader(ByVal grid As DataGrid, ByVal nCol As Integer)
+        TapAt(grid, grid.GetCellBounds(0, nCol).Left + 5, grid.GetCellBounds(0, nCol).Top - 5)
+    End Sub
+
+    Public Sub TapRow(ByVal grid As DataGrid, ByVal nRow As Integer)
+        TapAt(grid, grid.GetCellBounds(nRow, 0).Left + 5, grid.GetCellBounds(nRow, 0).Top + 5)
     End Sub
 
     ''' <summary>
