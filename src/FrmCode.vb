@@ -117,9 +117,9 @@ Public Class FrmCode
                 For i = 0 To sRows.Length - 1
                     sFields = sRows(i).Split(Chr(9))
                     DR = DT.NewRow()
-                    DR(0) = IIf(IsDBNull(sFields(0)), "", sFields(0))
-                    DR(1) = IIf(IsDBNull(sFields(1)), "", sFields(1))
-                    DR(2) = IIf(IsDBNull(sFields(2)), "", sFields(2))
+                    DR(COL_코드) = IIf(IsDBNull(sFields(COL_코드)), "", sFields(COL_코드))
+                    DR(COL_코드명) = IIf(IsDBNull(sFields(COL_코드명)), "", sFields(COL_코드명))
+                    DR(COL_금액) = IIf(IsDBNull(sFields(COL_금액)), "", sFields(COL_금액))
                     DT.Rows.Add(DR)
                 Next
 
@@ -139,11 +139,11 @@ Public Class FrmCode
 
         If Row < 0 Then Exit Function
 
-        m_sCodeName = DGMain.Item(Row, 1).ToString
-        m_sCodeCode = DGMain.Item(Row, 0).ToString
+        m_sCodeName = DGMain.Item(Row, COL_코드명).ToString
+        m_sCodeCode = DGMain.Item(Row, COL_코드).ToString
         ' For other kinds, m_dCodeAmount keeps the 0 that InitForm set.
         If m_iGubun = 2 Then
-            m_dCodeAmount = Val(DGMain.Item(Row, 2))
+            m_dCodeAmount = Val(DGMain.Item(Row, COL_금액))
         End If
         m_bSelect = True
 
@@ -272,10 +272,10 @@ Public Class FrmCode
 
 
     Private Sub BtnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelect.Click, MenuItem1.Click
-        m_sCodeName = DGMain.Item(DGMain.CurrentCell.RowNumber, 1).ToString
-        m_sCodeCode = DGMain.Item(DGMain.CurrentCell.RowNumber, 0).ToString
+        m_sCodeName = DGMain.Item(DGMain.CurrentCell.RowNumber, COL_코드명).ToString
+        m_sCodeCode = DGMain.Item(DGMain.CurrentCell.RowNumber, COL_코드).ToString
         If m_iGubun = 2 Then
-            m_dCodeAmount = Val(DGMain.Item(DGMain.CurrentCell.RowNumber, 2))
+            m_dCodeAmount = Val(DGMain.Item(DGMain.CurrentCell.RowNumber, COL_금액))
         End If
         m_bSelect = True
         Me.Close()
@@ -289,10 +289,10 @@ Public Class FrmCode
         If DGMain.HitTest(DGMain.PointToClient(Control.MousePosition)).Type <> DataGrid.HitTestType.Cell Then Exit Sub
         DGMain.Select(Row)
 
-        m_sCodeName = DGMain.Item(Row, 1).ToString
-        m_sCodeCode = DGMain.Item(Row, 0).ToString
+        m_sCodeName = DGMain.Item(Row, COL_코드명).ToString
+        m_sCodeCode = DGMain.Item(Row, COL_코드).ToString
         If m_iGubun = 2 Then
-            m_dCodeAmount = Val(DGMain.Item(Row, 2))
+            m_dCodeAmount = Val(DGMain.Item(Row, COL_금액))
         End If
 
         ' A single tap picks the row and closes the form. Callers read m_bSelect, which the close

@@ -50,8 +50,8 @@ Public Class FrmFix
     End Sub
 
     ''' <summary>
-    ''' Columns are added in COL_ index order, and BtnInsert writes its first ten values by number,
-    ''' so new columns go at the end. Amount is a string column.
+    ''' Columns are added in COL_ index order, which BtnInsert, BtnSend and Woosim_Basic use, so new
+    ''' columns go at the end. Amount is a string column.
     ''' </summary>
     Private Sub GradeReset(ByRef DG1 As DataGrid, ByRef DTS As DataSet, ByRef DT As DataTable)
         Try
@@ -375,26 +375,26 @@ Public Class FrmFix
 
             Dim DR As DataRow
             DR = DT.NewRow
-            DR.Item(0) = TxtPname.Text
-            DR.Item(1) = sRcode
-            DR.Item(2) = sTcode
+            DR.Item(COL_상품명) = TxtPname.Text
+            DR.Item(COL_원인코드) = sRcode
+            DR.Item(COL_결과코드) = sTcode
             ' Val reads leading digits only, and the result is stored as text in a string column.
             ' Example: "" gives 0, "12abc" gives 12, and "1,000" gives 1 because Val stops at the
             ' comma.
-            DR.Item(3) = Val(TxtMoney.Text)
-            DR.Item(4) = TxtMemo.Text
+            DR.Item(COL_금액) = Val(TxtMoney.Text)
+            DR.Item(COL_메모) = TxtMemo.Text
             ' The grid shows the free/paid word, and the hidden code "1" or "0" is what is sent
             ' and what decides the receipt total.
             If ChkFree.Checked = True Then
-                DR.Item(5) = "무상"
-                DR.Item(9) = "1"
+                DR.Item(COL_유무상) = "무상"
+                DR.Item(COL_유무상코드) = "1"
             Else
-                DR.Item(5) = "유상"
-                DR.Item(9) = "0"
+                DR.Item(COL_유무상) = "유상"
+                DR.Item(COL_유무상코드) = "0"
             End If
-            DR.Item(6) = TxtPcode.Text
-            DR.Item(7) = TxtRcode.Text
-            DR.Item(8) = TxtTcode.Text
+            DR.Item(COL_상품코드) = TxtPcode.Text
+            DR.Item(COL_원인code) = TxtRcode.Text
+            DR.Item(COL_결과code) = TxtTcode.Text
             ' Every row carries the AS number and the customer code, because each row is sent as a
             ' standalone record.
             DR.Item(COL_코드) = TxtASnum.Text
@@ -598,7 +598,7 @@ Public Class FrmFix
 #Region "전역변수"
     ''' <summary>
     ''' Each index must match the column order in GradeReset and the style order in
-    ''' CreateStyleTrade. BtnInsert writes by these numbers, and BtnSend and Woosim_Basic read the
+    ''' CreateStyleTrade. BtnInsert writes the row by them, and BtnSend and Woosim_Basic read the
     ''' grid by them.
     ''' </summary>
     Private Const COL_상품명 As Integer = 0

@@ -243,27 +243,27 @@ Public Class FrmManage
                 Dim newrow As DataRow
                 newrow = DT.NewRow
                 '/// 구분
-                If IIf(IsDBNull(arData(0)), "", arData(0)) = "0" Then
-                    newrow(0) = "대기"
-                ElseIf IIf(IsDBNull(arData(0)), "", arData(0)) = "9" Then
-                    newrow(0) = "완료"
+                If IIf(IsDBNull(arData(COL_구분)), "", arData(COL_구분)) = "0" Then
+                    newrow(COL_구분) = "대기"
+                ElseIf IIf(IsDBNull(arData(COL_구분)), "", arData(COL_구분)) = "9" Then
+                    newrow(COL_구분) = "완료"
                 Else
-                    newrow(0) = "???"
+                    newrow(COL_구분) = "???"
                 End If
                 '/// 방문예정일
-                newrow(1) = IIf(IsDBNull(arData(1)), "", arData(1))
+                newrow(COL_방문예정일) = IIf(IsDBNull(arData(COL_방문예정일)), "", arData(COL_방문예정일))
                 '/// 시간
-                newrow(2) = IIf(IsDBNull(arData(2)), "", arData(2))
+                newrow(COL_시간) = IIf(IsDBNull(arData(COL_시간)), "", arData(COL_시간))
                 '/// 고객명
-                newrow(3) = IIf(IsDBNull(arData(3)), "", arData(3))
+                newrow(COL_고객명) = IIf(IsDBNull(arData(COL_고객명)), "", arData(COL_고객명))
                 '/// 상품명
-                newrow(4) = IIf(IsDBNull(arData(4)), "", arData(4))
+                newrow(COL_상품명) = IIf(IsDBNull(arData(COL_상품명)), "", arData(COL_상품명))
                 '/// 비고
-                newrow(5) = IIf(IsDBNull(arData(5)), "", arData(5))
+                newrow(COL_비고) = IIf(IsDBNull(arData(COL_비고)), "", arData(COL_비고))
                 '/// 코드
-                newrow(6) = IIf(IsDBNull(arData(6)), "", arData(6))
+                newrow(COL_코드) = IIf(IsDBNull(arData(COL_코드)), "", arData(COL_코드))
                 '/// 고객코드
-                newrow(7) = IIf(IsDBNull(arData(7)), "", arData(7))
+                newrow(COL_고객코드) = IIf(IsDBNull(arData(COL_고객코드)), "", arData(COL_고객코드))
                 DT.Rows.Add(newrow)
             Next ii
 

@@ -8,7 +8,7 @@ Public Class FrmOrder
 #Region " 변수 설정 "
     ''' <summary>
     ''' These indexes must match the column order in GradeReset and the field order of the SELECT in
-    ''' Load_Main. GetCode uses 9 for COL_코드 directly.
+    ''' Load_Main.
     ''' </summary>
     Private Const COL_구분 = 0
     Private Const COL_방문예정일 = 1
@@ -365,7 +365,7 @@ Public Class FrmOrder
                     Dim aryRow_Data() As String
                     Dim aryRow() As String
                     ' Drops the final row separator. Otherwise Split yields an empty last row,
-                    ' whose single field would make aryRow(8) throw and abort the whole load.
+                    ' whose single field would make aryRow(COL_처리자) throw and abort the whole load.
                     If Strings.Right(Result, 1) = vbCr Then
                         Result = Strings.Left(Result, Len(Result) - 1)
                     End If
@@ -377,30 +377,30 @@ Public Class FrmOrder
                         ' matching the COL_ constants. A shorter row throws and stops the load at
                         ' that row.
                         aryRow = aryRow_Data(cnt1).Split(vbTab)
-                        ' Pending rows (state "0") that already have a handler in field 8 are
+                        ' Pending rows (state "0") that already have a handler (COL_처리자) are
                         ' skipped, so the list shows only unclaimed pending orders. The server's
                         ' 100-row limit applies before this filter, so fewer than 100 rows can
                         ' appear.
-                        If IIf(IsDBNull(aryRow(0)) = True, "", aryRow(0)) = "0" And IIf(IsDBNull(aryRow(8)) = True, "", aryRow(8)) <> "" Then
+                        If IIf(IsDBNull(aryRow(COL_구분)) = True, "", aryRow(COL_구분)) = "0" And IIf(IsDBNull(aryRow(COL_처리자)) = True, "", aryRow(COL_처리자)) <> "" Then
                             Continue For
                         End If
                         Dim NewRow As DataRow = DT.NewRow()
-                        If IIf(IsDBNull(aryRow(0)) = True, "", aryRow(0)) = "0" Then
-                            NewRow(0) = "대기"
-                        ElseIf IIf(IsDBNull(aryRow(0)) = True, "", aryRow(0)) = "9" Then
-                            NewRow(0) = "완료"
+                        If IIf(IsDBNull(aryRow(COL_구분)) = True, "", aryRow(COL_구분)) = "0" Then
+                            NewRow(COL_구분) = "대기"
+                        ElseIf IIf(IsDBNull(aryRow(COL_구분)) = True, "", aryRow(COL_구분)) = "9" Then
+                            NewRow(COL_구분) = "완료"
                         Else
-                            NewRow(0) = "???"
+                            NewRow(COL_구분) = "???"
                         End If
-                        NewRow(1) = IIf(IsDBNull(aryRow(1)) = True, "", aryRow(1))
-                        NewRow(2) = IIf(IsDBNull(aryRow(2)) = True, "", aryRow(2))
-                        NewRow(3) = IIf(IsDBNull(aryRow(3)) = True, "", aryRow(3))
-                        NewRow(4) = IIf(IsDBNull(aryRow(4)) = True, "", aryRow(4))
-                        NewRow(5) = IIf(IsDBNull(aryRow(5)) = True, "", aryRow(5))
-                        NewRow(6) = IIf(IsDBNull(aryRow(6)) = True, "", aryRow(6))
-                        NewRow(8) = IIf(IsDBNull(aryRow(8)) = True, "", aryRow(8))
-                        NewRow(7) = IIf(IsDBNull(aryRow(7)) = True, "", aryRow(7))
-                        NewRow(9) = IIf(IsDBNull(aryRow(9)) = True, "", aryRow(9))
+                        NewRow(COL_방문예정일) = IIf(IsDBNull(aryRow(COL_방문예정일)) = True, "", aryRow(COL_방문예정일))
+                        NewRow(COL_시간) = IIf(IsDBNull(aryRow(COL_시간)) = True, "", aryRow(COL_시간))
+                        NewRow(COL_고객명) = IIf(IsDBNull(aryRow(COL_고객명)) = True, "", aryRow(COL_고객명))
+                        NewRow(COL_상품명) = IIf(IsDBNull(aryRow(COL_상품명)) = True, "", aryRow(COL_상품명))
+                        NewRow(COL_주소1) = IIf(IsDBNull(aryRow(COL_주소1)) = True, "", aryRow(COL_주소1))
+                        NewRow(COL_주소2) = IIf(IsDBNull(aryRow(COL_주소2)) = True, "", aryRow(COL_주소2))
+                        NewRow(COL_처리자) = IIf(IsDBNull(aryRow(COL_처리자)) = True, "", aryRow(COL_처리자))
+                        NewRow(COL_비고) = IIf(IsDBNull(aryRow(COL_비고)) = True, "", aryRow(COL_비고))
+                        NewRow(COL_코드) = IIf(IsDBNull(aryRow(COL_코드)) = True, "", aryRow(COL_코드))
                         NewRow(COL_고객코드) = IIf(IsDBNull(aryRow(COL_고객코드)) = True, "", aryRow(COL_고객코드))
 
                         DT.Rows.Add(NewRow)
@@ -503,7 +503,7 @@ Public Class FrmOrder
         Dim nRow As Integer
         Try
             nRow = DGMain.CurrentCell.RowNumber
-            GetCode = DGMain(nRow, 9).ToString
+            GetCode = DGMain(nRow, COL_코드).ToString
         Catch ex As Exception
             GetCode = ""
             MsgBox(ex.Message)
@@ -527,7 +527,7 @@ Public Class FrmOrder
             Exit Sub
         End If
         ' Compares against the display text set in Load_Main, not the raw state.
-        If DGMain(DGMain.CurrentCell.RowNumber, 0).ToString = "완료" Then
+        If DGMain(DGMain.CurrentCell.RowNumber, COL_구분).ToString = "완료" Then
             MyMsgBox("이미 완료 되어진 AS 입니다.")
             Exit Sub
         End If

@@ -163,9 +163,9 @@ Public Class FrmProdSearch
                     sArrayL = strArray6(nRead).Split(Chr(9))
                     R = DT.NewRow
 
-                    R(0) = IIf(IsDBNull(sArrayL(0)) = True, "", sArrayL(0))
-                    R(1) = IIf(IsDBNull(sArrayL(1)) = True, "", sArrayL(1))
-                    R(2) = IIf(IsDBNull(sArrayL(2)) = True, "", sArrayL(2))
+                    R(COL_상품명) = IIf(IsDBNull(sArrayL(COL_상품명)) = True, "", sArrayL(COL_상품명))
+                    R(COL_규격) = IIf(IsDBNull(sArrayL(COL_규격)) = True, "", sArrayL(COL_규격))
+                    R(COL_코드) = IIf(IsDBNull(sArrayL(COL_코드)) = True, "", sArrayL(COL_코드))
 
                     DT.Rows.Add(R)
                 Next nRead

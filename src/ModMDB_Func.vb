@@ -68,7 +68,7 @@ Module ModMDB_Func
             cmd = conn.CreateCommand
             cmd.CommandType = CommandType.Text
             cmd.CommandText = ssql
-            If conn.State = 0 Then conn.Open()
+            If conn.State = ConnectionState.Closed Then conn.Open()
             cmd.ExecuteNonQuery()
             cmd = Nothing
 
@@ -118,7 +118,7 @@ Module ModMDB_Func
             cmd = conn.CreateCommand
             cmd.CommandType = CommandType.Text
             cmd.CommandText = ssql
-            If conn.State = 0 Then conn.Open()
+            If conn.State = ConnectionState.Closed Then conn.Open()
             sdr = cmd.ExecuteReader
 
         Catch ex As Exception

@@ -46,7 +46,7 @@ Module ModMain
 
             nResult = CreateMutex(IntPtr.Zero, True, sProcessName)
             If nResult <> 0 Then
-                If GetLastError() = 183 Then
+                If GetLastError() = ERROR_ALREADY_EXISTS Then
                     bCreate = True
                 End If
             End If
