@@ -91,79 +91,79 @@ Public Class FrmFix
 
         ts.MappingName = "ASinsert"
         '************************************************************
-        Dim CSname As New DataGridTextBoxColumn
-        CSname.HeaderText = "상품명"
-        CSname.MappingName = "상품명"
-        CSname.Width = 70
-        CSname.NullText = ""
-        Dim Si1Code As New DataGridTextBoxColumn
-        Si1Code.HeaderText = "원인코드"
-        Si1Code.MappingName = "원인코드"
-        Si1Code.Width = 80
-        Si1Code.NullText = ""
-        Dim Si1Name As New DataGridTextBoxColumn
-        Si1Name.HeaderText = "결과코드"
-        Si1Name.MappingName = "결과코드"
-        Si1Name.Width = 80
-        Si1Name.NullText = ""
-        Dim Si2Code As New DataGridTextBoxColumn
-        Si2Code.HeaderText = "금액"
-        Si2Code.MappingName = "금액"
-        Si2Code.Width = 50
-        Si2Code.NullText = ""
-        Dim BunjiGb As New DataGridTextBoxColumn
-        BunjiGb.HeaderText = "메모"
-        BunjiGb.MappingName = "메모"
-        BunjiGb.Width = 100
-        BunjiGb.NullText = ""
-        Dim DongGb As New DataGridTextBoxColumn
-        DongGb.HeaderText = "유무상"
-        DongGb.MappingName = "유무상"
-        DongGb.Width = 40
-        DongGb.NullText = ""
-        Dim DongCode As New DataGridTextBoxColumn
-        DongCode.HeaderText = "상품코드"
-        DongCode.MappingName = "상품코드"
-        DongCode.Width = 0
-        DongCode.NullText = ""
-        Dim Bunji As New DataGridTextBoxColumn
-        Bunji.HeaderText = "원인code"
-        Bunji.MappingName = "원인code"
-        Bunji.Width = 0
-        Bunji.NullText = ""
-        Dim HouseNo As New DataGridTextBoxColumn
-        HouseNo.HeaderText = "결과code"
-        HouseNo.MappingName = "결과code"
-        HouseNo.Width = 0
-        HouseNo.NullText = ""
-        Dim zibunAddr As New DataGridTextBoxColumn
-        zibunAddr.HeaderText = "유무상코드"
-        zibunAddr.MappingName = "유무상코드"
-        zibunAddr.Width = 0
-        zibunAddr.NullText = ""
-        Dim Code As New DataGridTextBoxColumn
-        Code.HeaderText = "코드"
-        Code.MappingName = "코드"
-        Code.Width = 0
-        Code.NullText = ""
-        Dim CustCode As New DataGridTextBoxColumn
-        CustCode.HeaderText = "고객코드"
-        CustCode.MappingName = "고객코드"
-        CustCode.Width = 0
-        CustCode.NullText = ""
+        Dim col_pname As New DataGridTextBoxColumn
+        col_pname.HeaderText = "상품명"
+        col_pname.MappingName = "상품명"
+        col_pname.Width = 70
+        col_pname.NullText = ""
+        Dim col_rname As New DataGridTextBoxColumn
+        col_rname.HeaderText = "원인코드"
+        col_rname.MappingName = "원인코드"
+        col_rname.Width = 80
+        col_rname.NullText = ""
+        Dim col_tname As New DataGridTextBoxColumn
+        col_tname.HeaderText = "결과코드"
+        col_tname.MappingName = "결과코드"
+        col_tname.Width = 80
+        col_tname.NullText = ""
+        Dim col_money As New DataGridTextBoxColumn
+        col_money.HeaderText = "금액"
+        col_money.MappingName = "금액"
+        col_money.Width = 50
+        col_money.NullText = ""
+        Dim col_memo As New DataGridTextBoxColumn
+        col_memo.HeaderText = "메모"
+        col_memo.MappingName = "메모"
+        col_memo.Width = 100
+        col_memo.NullText = ""
+        Dim col_free As New DataGridTextBoxColumn
+        col_free.HeaderText = "유무상"
+        col_free.MappingName = "유무상"
+        col_free.Width = 40
+        col_free.NullText = ""
+        Dim col_pcode As New DataGridTextBoxColumn
+        col_pcode.HeaderText = "상품코드"
+        col_pcode.MappingName = "상품코드"
+        col_pcode.Width = 0
+        col_pcode.NullText = ""
+        Dim col_rcode As New DataGridTextBoxColumn
+        col_rcode.HeaderText = "원인code"
+        col_rcode.MappingName = "원인code"
+        col_rcode.Width = 0
+        col_rcode.NullText = ""
+        Dim col_tcode As New DataGridTextBoxColumn
+        col_tcode.HeaderText = "결과code"
+        col_tcode.MappingName = "결과code"
+        col_tcode.Width = 0
+        col_tcode.NullText = ""
+        Dim col_freecode As New DataGridTextBoxColumn
+        col_freecode.HeaderText = "유무상코드"
+        col_freecode.MappingName = "유무상코드"
+        col_freecode.Width = 0
+        col_freecode.NullText = ""
+        Dim col_code As New DataGridTextBoxColumn
+        col_code.HeaderText = "코드"
+        col_code.MappingName = "코드"
+        col_code.Width = 0
+        col_code.NullText = ""
+        Dim col_ccode As New DataGridTextBoxColumn
+        col_ccode.HeaderText = "고객코드"
+        col_ccode.MappingName = "고객코드"
+        col_ccode.Width = 0
+        col_ccode.NullText = ""
 
-        ts.GridColumnStyles.Add(CSname)
-        ts.GridColumnStyles.Add(Si1Code)
-        ts.GridColumnStyles.Add(Si1Name)
-        ts.GridColumnStyles.Add(Si2Code)
-        ts.GridColumnStyles.Add(BunjiGb)
-        ts.GridColumnStyles.Add(DongGb)
-        ts.GridColumnStyles.Add(DongCode)
-        ts.GridColumnStyles.Add(Bunji)
-        ts.GridColumnStyles.Add(HouseNo)
-        ts.GridColumnStyles.Add(zibunAddr)
-        ts.GridColumnStyles.Add(Code)
-        ts.GridColumnStyles.Add(CustCode)
+        ts.GridColumnStyles.Add(col_pname)
+        ts.GridColumnStyles.Add(col_rname)
+        ts.GridColumnStyles.Add(col_tname)
+        ts.GridColumnStyles.Add(col_money)
+        ts.GridColumnStyles.Add(col_memo)
+        ts.GridColumnStyles.Add(col_free)
+        ts.GridColumnStyles.Add(col_pcode)
+        ts.GridColumnStyles.Add(col_rcode)
+        ts.GridColumnStyles.Add(col_tcode)
+        ts.GridColumnStyles.Add(col_freecode)
+        ts.GridColumnStyles.Add(col_code)
+        ts.GridColumnStyles.Add(col_ccode)
 
         DG1.TableStyles.Clear()
         DG1.TableStyles.Add(ts)

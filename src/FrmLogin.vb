@@ -34,16 +34,16 @@ Public Class FrmLogin
 
         Dim sSQL As String
         Dim sResult As String
-        Dim dblVer As Long
+        Dim nVer As Long
 
 
         sSQL = g_sLogginDBName + vbTab + vbTab + "008" + vbTab + "5" + vbCr
 
         sResult = Replace(GetSQLResult(sSQL), vbCr, "")
 
-        dblVer = Val(Mid(sResult, 2))
+        nVer = Val(Mid(sResult, 2))
 
-        If dblVer <> g_sDBUpGradeVer Then
+        If nVer <> g_nDBUpGradeVer Then
             MsgBox("PDA 프로그램이 업그레이드 되었습니다. " & Chr(&H27) & "메뉴>>최신버젼 재설치" & Chr(&H27) & " 메뉴를 이용하여 최신버젼을 설치하세요.")
         End If
 

@@ -65,9 +65,9 @@ Public Class FrmManage
         '/// 그리드 이벤트 :  스타일 이벤트 및 
         '///                  그리드 열 이벤트를 생성한다.
         '///////////////////////////////////////////////////////////////////////////////
-        Dim ACS59Style As New DataGridTableStyle
+        Dim myTableStyle As New DataGridTableStyle
         'DataGrid안의 DataTable
-        ACS59Style.MappingName = "Manage"
+        myTableStyle.MappingName = "Manage"
 
         '//////////////////////////////////////////////////////////////////////////
         '//  속성 상태 추가
@@ -135,16 +135,16 @@ Public Class FrmManage
         col_ccode.Width = 0
         col_ccode.NullText = ""
 
-        ACS59Style.GridColumnStyles.Add(col_state)
-        ACS59Style.GridColumnStyles.Add(col_date1)
-        ACS59Style.GridColumnStyles.Add(col_time)
-        ACS59Style.GridColumnStyles.Add(col_cusname)
-        ACS59Style.GridColumnStyles.Add(col_item)
-        ACS59Style.GridColumnStyles.Add(col_bigo)
-        ACS59Style.GridColumnStyles.Add(col_code)
-        ACS59Style.GridColumnStyles.Add(col_ccode)
+        myTableStyle.GridColumnStyles.Add(col_state)
+        myTableStyle.GridColumnStyles.Add(col_date1)
+        myTableStyle.GridColumnStyles.Add(col_time)
+        myTableStyle.GridColumnStyles.Add(col_cusname)
+        myTableStyle.GridColumnStyles.Add(col_item)
+        myTableStyle.GridColumnStyles.Add(col_bigo)
+        myTableStyle.GridColumnStyles.Add(col_code)
+        myTableStyle.GridColumnStyles.Add(col_ccode)
         DG1.TableStyles.Clear()
-        DG1.TableStyles.Add(ACS59Style)
+        DG1.TableStyles.Add(myTableStyle)
     End Sub
 
     Private Sub Int_date()
@@ -177,7 +177,7 @@ Public Class FrmManage
     Private Function Load_Main(ByRef DG1 As DataGrid) As Integer
         Try
 
-            Dim tmpstr1 As String
+            Dim sResult As String
             Dim sInRec As String
 
             DT.Clear()
@@ -210,18 +210,18 @@ Public Class FrmManage
             ' The server returns at most 100 rows, so the grid count never exceeds 100.
             sInRec = sInRec & " LIMIT 100 "
 
-            tmpstr1 = GetSQLResult(sInRec)
+            sResult = GetSQLResult(sInRec)
 
             ' The first character of the reply is a status flag. "e" is an error. A bare "s" exits
             ' with the Integer default of 0, so with DT already cleared the grid is left empty.
-            If tmpstr1.Substring(0, 1) = "e" Then
+            If sResult.Substring(0, 1) = "e" Then
                 '//에러 발생표시
                 MyMsgBox("전송데이타에 문제가 발생했습니다.")
                 Return 0
-            ElseIf tmpstr1 = "s" Then
+            ElseIf sResult = "s" Then
                 Exit Function
             End If
-            tmpstr1 = tmpstr1.Substring(1)
+            sResult = sResult.Substring(1)
 
             Dim arData() As String
             Dim ds As New DataSet
@@ -229,11 +229,11 @@ Public Class FrmManage
             ' Dropping the trailing CR keeps Split from yielding an empty last element; that
             ' element would have no field 1, so indexing it would throw into the Catch and the
             ' function would return 0.
-            If Microsoft.VisualBasic.Right(tmpstr1, 1) = Chr(13) Then
-                tmpstr1 = Microsoft.VisualBasic.Left(tmpstr1, Len(tmpstr1) - 1)
+            If Microsoft.VisualBasic.Right(sResult, 1) = Chr(13) Then
+                sResult = Microsoft.VisualBasic.Left(sResult, Len(sResult) - 1)
             End If
             Dim arDataRow() As String
-            arDataRow = tmpstr1.Split(Chr(13))
+            arDataRow = sResult.Split(Chr(13))
             ' Each row must hold 8 tab-separated fields in the SELECT order. A shorter row throws
             ' into the Catch, which shows the message and returns 0, and the rows already added
             ' stay in the grid.
@@ -308,18 +308,18 @@ Public Class FrmManage
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         '금주조회
-        Dim Sunday As Date
-        Dim Saturday As Date
+        Dim FirstDay As Date
+        Dim LastDay As Date
         Dim currentDate As DateTime = Date.Now
 
         ' The week starts on Monday: on a Wednesday (3) this steps back 2 days, and on a Sunday (0)
         ' back 6. The range always ends today.
-        Sunday = currentDate.AddDays(-((Today.DayOfWeek + 6) Mod 7))
+        FirstDay = currentDate.AddDays(-((Today.DayOfWeek + 6) Mod 7))
 
-        Saturday = Today
+        LastDay = Today
 
-        Me.DTdate1.Value = Format(Sunday, "yyyy-MM-dd")
-        Me.DTdate2.Value = Format(Saturday, "yyyy-MM-dd")
+        Me.DTdate1.Value = Format(FirstDay, "yyyy-MM-dd")
+        Me.DTdate2.Value = Format(LastDay, "yyyy-MM-dd")
 
     End Sub
 

@@ -203,32 +203,32 @@ Public Class FrmOrder
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
         ' DayOfWeek counts Sunday as 0. The week starts on Monday: Wednesday (3) moves back 2 days
         ' and Sunday (0) back 6.
-        monday = dtNow.AddDays(-((Today.DayOfWeek + 6) Mod 7))
-        sunday = Today
+        dtFrom = dtNow.AddDays(-((Today.DayOfWeek + 6) Mod 7))
+        dtTo = Today
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
-        monday = dtNow.AddDays(-dtNow.Day + 1)
+        dtFrom = dtNow.AddDays(-dtNow.Day + 1)
         ' Last day = first day + days in month - 1. A 30-day month adds 29.
-        sunday = monday.AddDays(DateTime.DaysInMonth(dtNow.Year, dtNow.Month) - 1)
+        dtTo = dtFrom.AddDays(DateTime.DaysInMonth(dtNow.Year, dtNow.Month) - 1)
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
@@ -237,57 +237,57 @@ Public Class FrmOrder
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
-        monday = dtNow.AddDays(-7)
-        sunday = Format(Today, "yyyy-MM-dd")
+        dtFrom = dtNow.AddDays(-7)
+        dtTo = Format(Today, "yyyy-MM-dd")
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
         ' AddMonths keeps the day when it can and otherwise clamps to the month's last day. Day 31
         ' minus one month into a 30-day month gives day 30.
-        monday = dtNow.AddMonths(-1)
-        sunday = Format(Today, "yyyy-MM-dd")
+        dtFrom = dtNow.AddMonths(-1)
+        dtTo = Format(Today, "yyyy-MM-dd")
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
-        monday = dtNow.AddMonths(-6)
-        sunday = Format(Today, "yyyy-MM-dd")
+        dtFrom = dtNow.AddMonths(-6)
+        dtTo = Format(Today, "yyyy-MM-dd")
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
-        Dim monday As Date
-        Dim sunday As Date
+        Dim dtFrom As Date
+        Dim dtTo As Date
         Dim dtNow As Date
 
         dtNow = Date.Now
-        monday = dtNow.AddMonths(-12)
-        sunday = Format(Today, "yyyy-MM-dd")
+        dtFrom = dtNow.AddMonths(-12)
+        dtTo = Format(Today, "yyyy-MM-dd")
 
-        DTdate1.Value = Format(monday, "yyyy-MM-dd")
-        DTdate2.Value = Format(sunday, "yyyy-MM-dd")
+        DTdate1.Value = Format(dtFrom, "yyyy-MM-dd")
+        DTdate2.Value = Format(dtTo, "yyyy-MM-dd")
     End Sub
 
     Private Sub Select_Grid()

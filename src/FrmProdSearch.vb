@@ -110,13 +110,13 @@ Public Class FrmProdSearch
 
 #Region "상품 목록 조회"
     Private Function Load_Main(ByRef DG1 As DataGrid) As Integer
-        Dim sCmd As String
+        Dim sResult As String
         Dim sData As String
-        Dim strArray6() As String
-        Dim sArrayL() As String
+        Dim sRows() As String
+        Dim sFields() As String
         Dim tempDt As DataSet
         Dim R As DataRow
-        Dim nRead As Integer
+        Dim i As Integer
 
         Try
 
@@ -141,34 +141,34 @@ Public Class FrmProdSearch
             sData = sData & " ORDER BY p.name "
             sData = sData & " LIMIT 100 "
 
-            sCmd = GetSQLResult(sData)
+            sResult = GetSQLResult(sData)
 
-            If sCmd.Substring(0, 1) = "e" Then
+            If sResult.Substring(0, 1) = "e" Then
                 MyMsgBox("전송데이타에 문제가 발생했습니다.")
                 Return 0
             End If
 
-            If sCmd <> "s" Then
+            If sResult <> "s" Then
                 '정상데이타(앞에's'제거) 
-                sCmd = sCmd.Substring(1)
+                sResult = sResult.Substring(1)
 
                 tempDt = New DataSet
 
-                If Strings.Right(sCmd, 1) = Chr(13) Then
-                    sCmd = Strings.Left(sCmd, Len(sCmd) - 1)
+                If Strings.Right(sResult, 1) = Chr(13) Then
+                    sResult = Strings.Left(sResult, Len(sResult) - 1)
                 End If
 
-                strArray6 = sCmd.Split(Chr(13))
-                For nRead = 0 To strArray6.Length - 1
-                    sArrayL = strArray6(nRead).Split(Chr(9))
+                sRows = sResult.Split(Chr(13))
+                For i = 0 To sRows.Length - 1
+                    sFields = sRows(i).Split(Chr(9))
                     R = DT.NewRow
 
-                    R(COL_상품명) = IIf(IsDBNull(sArrayL(COL_상품명)) = True, "", sArrayL(COL_상품명))
-                    R(COL_규격) = IIf(IsDBNull(sArrayL(COL_규격)) = True, "", sArrayL(COL_규격))
-                    R(COL_코드) = IIf(IsDBNull(sArrayL(COL_코드)) = True, "", sArrayL(COL_코드))
+                    R(COL_상품명) = IIf(IsDBNull(sFields(COL_상품명)) = True, "", sFields(COL_상품명))
+                    R(COL_규격) = IIf(IsDBNull(sFields(COL_규격)) = True, "", sFields(COL_규격))
+                    R(COL_코드) = IIf(IsDBNull(sFields(COL_코드)) = True, "", sFields(COL_코드))
 
                     DT.Rows.Add(R)
-                Next nRead
+                Next i
                 DG1.DataSource = DT
                 DG_Degign(DG1)
                 Call CreateStyleTrade(DG1)
@@ -208,39 +208,39 @@ Public Class FrmProdSearch
 
     Private Sub CreateStyleTrade(ByRef DG1 As DataGrid)
         'table1 스타일 정의
-        Dim SrtDgTable As New DataGridTableStyle
-        Dim tBoxCol1_3 As New DataGridTextBoxColumn
-        Dim tBoxCol1_4 As New DataGridTextBoxColumn
-        Dim tBoxCol1_5 As New DataGridTextBoxColumn
+        Dim myTableStyle As New DataGridTableStyle
+        Dim TB_상품명 As New DataGridTextBoxColumn
+        Dim TB_규격 As New DataGridTextBoxColumn
+        Dim TB_코드 As New DataGridTextBoxColumn
 
-        SrtDgTable.MappingName = "Product"
+        myTableStyle.MappingName = "Product"
 
         '상세정보 Grid 의 column 설정 
-        tBoxCol1_3.HeaderText = "상품명"
-        tBoxCol1_3.MappingName = "상품명"
-        tBoxCol1_3.Width = 150
-        tBoxCol1_3.NullText = ""
+        TB_상품명.HeaderText = "상품명"
+        TB_상품명.MappingName = "상품명"
+        TB_상품명.Width = 150
+        TB_상품명.NullText = ""
 
-        tBoxCol1_4.HeaderText = "규격"
-        tBoxCol1_4.MappingName = "규격"
-        tBoxCol1_4.Width = 55
-        tBoxCol1_4.NullText = ""
+        TB_규격.HeaderText = "규격"
+        TB_규격.MappingName = "규격"
+        TB_규격.Width = 55
+        TB_규격.NullText = ""
 
-        tBoxCol1_5.HeaderText = "코드"
-        tBoxCol1_5.MappingName = "코드"
-        tBoxCol1_5.Width = 0
-        tBoxCol1_5.NullText = ""
+        TB_코드.HeaderText = "코드"
+        TB_코드.MappingName = "코드"
+        TB_코드.Width = 0
+        TB_코드.NullText = ""
 
         ' add styles to grid
-        SrtDgTable.GridColumnStyles.Add(tBoxCol1_3)
-        SrtDgTable.GridColumnStyles.Add(tBoxCol1_4)
-        SrtDgTable.GridColumnStyles.Add(tBoxCol1_5)
+        myTableStyle.GridColumnStyles.Add(TB_상품명)
+        myTableStyle.GridColumnStyles.Add(TB_규격)
+        myTableStyle.GridColumnStyles.Add(TB_코드)
 
         '-------------------------------------------------
         '   적용 
         '--------------------------------------------------
         DG1.TableStyles.Clear()
-        DG1.TableStyles.Add(SrtDgTable)
+        DG1.TableStyles.Add(myTableStyle)
     End Sub
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click

@@ -17,7 +17,7 @@ Module ModMain
     Public g_bSucc As Boolean = False
     Public g_bAttestation As Boolean = False
 
-    Public g_sDBUpGradeVer As Long = 8
+    Public g_nDBUpGradeVer As Long = 8
     Public g_bNumView As Boolean = True       '정보번호 표시여부
     Public g_bInternet As Boolean = True
 
