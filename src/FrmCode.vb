@@ -67,7 +67,6 @@ Public Class FrmCode
         Dim sResult As String
         Dim sSQL As String
         Dim sFields() As String
-        Dim DS As DataSet
         Dim DR As DataRow
         Dim sRows() As String
         Dim i As Integer
@@ -106,7 +105,6 @@ Public Class FrmCode
             ' reply has a one-character status prefix that is cut off next.
             If sResult <> "s" Then
                 sResult = sResult.Substring(1)
-                DS = New DataSet()
                 ' The trailing CR is dropped so the split does not add an empty last row.
                 If Microsoft.VisualBasic.Right(sResult, 1) = vbCr Then
                     sResult = Microsoft.VisualBasic.Left(sResult, Len(sResult) - 1)

@@ -543,10 +543,8 @@ Public Class FrmFix
             Exit Sub
         End If
 
-        Dim i As Integer
         ' Only printer kind 0 is handled. Other values print nothing and show no message.
-        i = g_iPrtKind
-        If i = 0 Then   'Woosim 프린터
+        If g_iPrtKind = 0 Then   'Woosim 프린터
             Call Woosim_Basic()
         End If
 
@@ -635,7 +633,6 @@ Public Class FrmFix
 
         Dim sPrtName As String = ""   '프린터 포트명, "" : 자동검색, 각 시스템별로 generic /TEXT ONLY 이름을 넣어주면 찾아간다.
         Dim str As String
-        Dim element As Integer
 
         Dim Protocol As Boolean       'true일 경우 NAK/ACK 적용
         'false(IR 통신 or No 데이터 폭주에 따른 프린터 버퍼문제)
@@ -662,7 +659,6 @@ Public Class FrmFix
         Try
 
             Dim sSQL As String = ""
-            sSQL = ""
             sSQL &= g_sLogginDBName & Chr(9) & g_sLogginUCode & Chr(9) & "002" & Chr(9) & "7" & Chr(13)
             sSQL &= "SELECT "
             sSQL &= " compname "
@@ -691,9 +687,7 @@ Public Class FrmFix
                     If Microsoft.VisualBasic.Right(str, 1) = Chr(13) Then
                         str = Microsoft.VisualBasic.Left(str, Len(str) - 1)
                     End If
-                    Dim delimStr As String = Chr(9)
-                    Dim delimiter As Char() = delimStr.ToCharArray()
-                    Dim records() As String = str.Split(delimiter)
+                    Dim records() As String = str.Split(Chr(9))
                     Gong_Name = records(0)
                     Gong_Ceo = records(1)
                     Gong_Jumno = records(2)
@@ -729,9 +723,7 @@ Public Class FrmFix
                     If Microsoft.VisualBasic.Right(str, 1) = Chr(13) Then
                         str = Microsoft.VisualBasic.Left(str, Len(str) - 1)
                     End If
-                    Dim delimStr As String = Chr(9)
-                    Dim delimiter As Char() = delimStr.ToCharArray()
-                    Dim records() As String = str.Split(delimiter)
+                    Dim records() As String = str.Split(Chr(9))
                     Ceo_Name = records(0)
                     Ceo_Ceo = records(1)
                     Ceo_Addr = records(2) & " " & records(3)
@@ -760,7 +752,7 @@ Public Class FrmFix
                     Protocol = False
             End Select
 
-            element = InitPrinter(sPrtName, BaudRate, Protocol)
+            InitPrinter(sPrtName, BaudRate, Protocol)
 
 
             command(0) = &H1B
@@ -832,12 +824,7 @@ Public Class FrmFix
                 Exit Sub
             End If
 
-            Dim strTest As String = ""
-            If ClosePrinter() Then
-                strTest = "Close success"
-            Else
-                strTest = "Close failure"
-            End If
+            ClosePrinter()
 
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -30,8 +30,6 @@ Public Class FrmLogin
     End Sub
 
     Private Sub UpGradeVer_Check()
-        Dim rnd As New Random
-
         Dim sSQL As String
         Dim sResult As String
         Dim nVer As Long

@@ -224,7 +224,6 @@ Public Class FrmManage
             sResult = sResult.Substring(1)
 
             Dim arData() As String
-            Dim ds As New DataSet
 
             ' Dropping the trailing CR keeps Split from yielding an empty last element; that
             ' element would have no field 1, so indexing it would throw into the Catch and the

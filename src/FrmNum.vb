@@ -1,15 +1,15 @@
 Public Class FrmNum
 
     Private Sub BtnNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum1.Click
-        TxtNum.Text = TxtNum.Text.ToString & "1"
+        TxtNum.Text = TxtNum.Text & "1"
     End Sub
 
     Private Sub BtnNum2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum2.Click
-        TxtNum.Text = TxtNum.Text.ToString & "2"
+        TxtNum.Text = TxtNum.Text & "2"
     End Sub
 
     Private Sub BtnNum3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum3.Click
-        TxtNum.Text = TxtNum.Text.ToString & "3"
+        TxtNum.Text = TxtNum.Text & "3"
     End Sub
 
     Private Sub FrmNum_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -22,35 +22,35 @@ Public Class FrmNum
     End Sub
 
     Private Sub BtnNum4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum4.Click
-        TxtNum.Text = TxtNum.Text.ToString & "4"
+        TxtNum.Text = TxtNum.Text & "4"
     End Sub
 
     Private Sub BtnNum5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum5.Click
-        TxtNum.Text = TxtNum.Text.ToString & "5"
+        TxtNum.Text = TxtNum.Text & "5"
     End Sub
 
     Private Sub BtnNum6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum6.Click
-        TxtNum.Text = TxtNum.Text.ToString & "6"
+        TxtNum.Text = TxtNum.Text & "6"
     End Sub
 
     Private Sub BtnNum7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum7.Click
-        TxtNum.Text = TxtNum.Text.ToString & "7"
+        TxtNum.Text = TxtNum.Text & "7"
     End Sub
 
     Private Sub BtnNum8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum8.Click
-        TxtNum.Text = TxtNum.Text.ToString & "8"
+        TxtNum.Text = TxtNum.Text & "8"
     End Sub
 
     Private Sub BtnNum9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum9.Click
-        TxtNum.Text = TxtNum.Text.ToString & "9"
+        TxtNum.Text = TxtNum.Text & "9"
     End Sub
 
     Private Sub BtnNum0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum0.Click
-        TxtNum.Text = TxtNum.Text.ToString & "0"
+        TxtNum.Text = TxtNum.Text & "0"
     End Sub
 
     Private Sub BtnNum00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum00.Click
-        TxtNum.Text = TxtNum.Text.ToString & "00"
+        TxtNum.Text = TxtNum.Text & "00"
     End Sub
 
     Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
@@ -80,13 +80,13 @@ Public Class FrmNum
 
     Private Sub BtnNumZum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNumZum.Click
         ' A second point can be added, but Val ignores everything from it onward.
-        TxtNum.Text = TxtNum.Text.ToString & "."
+        TxtNum.Text = TxtNum.Text & "."
     End Sub
 
     Private Sub BtnMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMinus.Click
         ' Strips every minus sign and puts one in front, so repeated taps keep the number
         ' negative: "12" and "-12" both become "-12".
-        TxtNum.Text = "-" & Replace(TxtNum.Text.ToString, "-", "", 1)
+        TxtNum.Text = "-" & Replace(TxtNum.Text, "-", "", 1)
     End Sub
 
     Private Sub BtnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDel.Click

@@ -361,7 +361,6 @@ Public Class FrmOrder
             Else
                 If Result <> "s" Then
                     Result = Result.Substring(1)
-                    Dim DS As New DataSet
                     Dim aryRow_Data() As String
                     Dim aryRow() As String
                     ' Drops the final row separator. Otherwise Split yields an empty last row,

@@ -56,14 +56,11 @@ Public Class FrmProdSearch
 
 
     Private Function SelectRow(ByVal Row As Long) As Boolean
-        Dim lRow As Long
-
         SelectRow = False
 
-        lRow = Row
-        If lRow >= 0 Then
-            sPname = DGMain.Item(lRow, COL_상품명).ToString
-            sPcode = DGMain.Item(lRow, COL_코드).ToString
+        If Row >= 0 Then
+            sPname = DGMain.Item(Row, COL_상품명).ToString
+            sPcode = DGMain.Item(Row, COL_코드).ToString
             bSelect = True
             SelectRow = True
         End If
@@ -114,7 +111,6 @@ Public Class FrmProdSearch
         Dim sData As String
         Dim sRows() As String
         Dim sFields() As String
-        Dim tempDt As DataSet
         Dim R As DataRow
         Dim i As Integer
 
@@ -151,8 +147,6 @@ Public Class FrmProdSearch
             If sResult <> "s" Then
                 '정상데이타(앞에's'제거) 
                 sResult = sResult.Substring(1)
-
-                tempDt = New DataSet
 
                 If Strings.Right(sResult, 1) = Chr(13) Then
                     sResult = Strings.Left(sResult, Len(sResult) - 1)

@@ -116,7 +116,7 @@ Module ModMain
 
             readerstream = readerstream.Replace("<?xml version=""1.0"" encoding=""utf-8""?>", String.Empty)
 
-            GetInjungServerIP = readerstream.ToString
+            GetInjungServerIP = readerstream
         Catch ex As System.Exception
             GetInjungServerIP = ""
             MsgBox("인증서버 IP 체크 오류")
@@ -180,9 +180,9 @@ lb_Exit:
 
     Public Function DataFormatChange(ByVal sdate As String) As String
         DataFormatChange = ""
-        If (CInt(sdate.Length) = 10) Then
+        If (sdate.Length = 10) Then
             DataFormatChange = sdate
-        ElseIf (CInt(sdate.Length) = 8) Then
+        ElseIf (sdate.Length = 8) Then
             DataFormatChange = "20" + sdate
         End If
     End Function
@@ -199,7 +199,6 @@ lb_Exit:
         Try
             Dim sMsg As String = ""       '보냄
 
-            sMsg = ""
             sMsg = sMsg + g_sLogginDBName + Chr(9) + g_sLogginUCode + Chr(9) + "040" + Chr(9) + "3" + Chr(13)
             sMsg = sMsg + sAcode & Chr(9)
             sMsg = sMsg + g_sLogginUCode & Chr(9)

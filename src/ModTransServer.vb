@@ -22,7 +22,7 @@ Module ModTransServer
             tcpclient = New System.Net.Sockets.TcpClient
             tcpclient.Connect(New IPEndPoint(SockIp, sPort))
             netstream = tcpclient.GetStream
-            byteArr = System.Text.Encoding.Default.GetBytes(SendMsg.ToCharArray)
+            byteArr = System.Text.Encoding.Default.GetBytes(SendMsg)
             netstream.Write(byteArr, 0, byteArr.Length)
             ' The server closes the connection after its reply, so everything up to then is read.
             Dim received As New MemoryStream()
@@ -78,7 +78,7 @@ Module ModTransServer
                 tmpRslt = tmpRslt.Substring(1)
                 sRecord = tmpRslt.Split(Chr(9))
 
-                tmpRslt = Replace(sRecord(0).ToString, vbCr, "")
+                tmpRslt = Replace(sRecord(0), vbCr, "")
 
             End If
         Catch ex As Exception
