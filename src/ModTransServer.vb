@@ -9,7 +9,7 @@ Module ModTransServer
     Public Function GetSQLResult(ByVal SendMsg As String) As String
         Dim sPort As Integer = 50002
         Dim tcpclient As TcpClient
-        Dim Buffer() As Byte = New Byte(16384) {}
+        Dim Buffer() As Byte
         Dim byteArr() As Byte
         Dim strTmp As String
         Dim nRead As Integer
